@@ -5,6 +5,16 @@ Imports APC615.APC615Function
 Imports APC1700.APC1700Function
 Module Common
 
+    ''' <summary>
+    ''' The four common alarms are the first four entries of the alarm list.
+    ''' </summary>
+    Public Enum _AlarmType
+        [Stop]
+        Warning
+        SharpStop
+        SharpError
+    End Enum
+
     Public Sub InitControlsName(ByVal NodeName As String, ByVal frm As Form)
 
         Dim DicF As Dictionary(Of String, String)
@@ -763,9 +773,9 @@ Read_Data_End:
         End If
     End Sub
 
-    Public Sub LedDisplayN1(ByRef Pbox As PictureBox, ByVal Bit As UInt16, ByVal bit1 As UInt16)
+    Public Sub LedDisplayN1(ByRef Pbox As PictureBox, ByVal Bit As UInt16, ByVal bit1 As UInt16, Optional ByVal Yellow As Boolean = False)
         If BitDataN(Bit, bit1) Then
-            Pbox.Image = My.Resources.LED亮
+            Pbox.Image = IIf(Yellow, My.Resources.Yellow_Ulight, My.Resources.LED亮)
         Else
             Pbox.Image = My.Resources.Green_Ulight
         End If

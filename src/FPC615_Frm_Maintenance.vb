@@ -78,7 +78,7 @@ Partial Public Class FPC615_Frm_Maintenance
         End Try
     End Sub
 
-    Private Sub NumericUpDown1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub NumericUpDown1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudTime1.ValueChanged
         NumDValueChanged(Me.cboClockType1, Me.nudTime1.Value, Me.lblWH_Time1)
     End Sub
 
@@ -93,16 +93,16 @@ Partial Public Class FPC615_Frm_Maintenance
             Dim clock As String
             ' Format pads to two digits and Right keeps the last two, so 7 becomes "07" and 123
             ' becomes "23". The year is then prefixed with "20". Entry 180 is not used.
-            clock = Right(Format(RealTimeData(177), "00"), 2)
+            clock = Strings.Right(Format(RealTimeData(177), "00"), 2)
             ' Mod keeps the month at 0 to 12 and the day at 0 to 31. A month or day of 0, or a day
             ' past the month's end, makes Date.Parse throw, and nothing in this method catches it.
-            clock = clock & " - " & Right(Format(RealTimeData(178) Mod 13, "00"), 2)
-            clock = clock & " - " & Right(Format(RealTimeData(179) Mod 32, "00"), 2)
+            clock = clock & " - " & Strings.Right(Format(RealTimeData(178) Mod 13, "00"), 2)
+            clock = clock & " - " & Strings.Right(Format(RealTimeData(179) Mod 32, "00"), 2)
             clock = "20" & clock
 
-            clock = clock & " " & Right(Format(RealTimeData(181) Mod 24, "00"), 2)
-            clock = clock & ":" & Right(Format(RealTimeData(182) Mod 60, "00"), 2)
-            clock = clock & ":" & Right(Format(RealTimeData(183) Mod 60, "00"), 2)
+            clock = clock & " " & Strings.Right(Format(RealTimeData(181) Mod 24, "00"), 2)
+            clock = clock & ":" & Strings.Right(Format(RealTimeData(182) Mod 60, "00"), 2)
+            clock = clock & ":" & Strings.Right(Format(RealTimeData(183) Mod 60, "00"), 2)
 
             controllerClock = Date.Parse(clock)
         End If
@@ -128,7 +128,7 @@ Partial Public Class FPC615_Frm_Maintenance
         End If
     End Sub
 
-    Private Sub txtBQ1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtBQ1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtBQ1.LostFocus, txtBQ2.LostFocus, txtBQ3.LostFocus, txtBQ4.LostFocus, txtBQ5.LostFocus
         ' Does nothing until frmLoad is set, so filling the boxes while the form loads does not
         ' trigger the hint logic.
         If frmLoad = False Then Exit Sub
@@ -143,7 +143,7 @@ Partial Public Class FPC615_Frm_Maintenance
         End If
     End Sub
 
-    Private Sub txtBQ1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub txtBQ1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtBQ1.MouseClick, txtBQ2.MouseClick, txtBQ3.MouseClick, txtBQ4.MouseClick, txtBQ5.MouseClick
         If frmLoad = False Then Exit Sub
 
         Dim txt As TextBox = CType(sender, TextBox)
@@ -154,7 +154,7 @@ Partial Public Class FPC615_Frm_Maintenance
         End If
     End Sub
 
-    Private Sub txtBQ1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtBQ1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtBQ1.TextChanged, txtBQ2.TextChanged, txtBQ3.TextChanged, txtBQ4.TextChanged, txtBQ5.TextChanged
         If frmLoad = False Then Exit Sub
 
         Dim txt As TextBox = CType(sender, TextBox)
@@ -162,59 +162,59 @@ Partial Public Class FPC615_Frm_Maintenance
         If txt.Text <> Info(info_Text.输入维护标签) Then ChkTxtMaxByte(txt, 20)
     End Sub
 
-    Private Sub nudTime2A_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub nudTime2A_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudTime2A.ValueChanged
         NumDValueChanged(Me.cboClockType2, nudTime2.Value - nudTime2A.Value, Me.lblWH_Time2A)
     End Sub
 
-    Private Sub nudTime1B_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub nudTime1B_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudTime1B.ValueChanged
         NumDValueChanged(Me.cboClockType1, nudTime1.Value - nudTime1B.Value, Me.lblWH_Time1B)
     End Sub
 
-    Private Sub nudTime2_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub nudTime2_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudTime2.ValueChanged
         NumDValueChanged(Me.cboClockType2, nudTime2.Value, Me.lblWH_Time2)
     End Sub
 
-    Private Sub nudTime2B_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub nudTime2B_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudTime2B.ValueChanged
         NumDValueChanged(Me.cboClockType2, nudTime2.Value - nudTime2B.Value, Me.lblWH_Time2B)
     End Sub
 
-    Private Sub nudTime3B_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub nudTime3B_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudTime3B.ValueChanged
         NumDValueChanged(Me.cboClockType3, nudTime3.Value - nudTime3B.Value, Me.lblWH_Time3B)
     End Sub
 
-    Private Sub nudTime3A_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub nudTime3A_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudTime3A.ValueChanged
         NumDValueChanged(Me.cboClockType3, nudTime3.Value - nudTime3A.Value, Me.lblWH_Time3A)
     End Sub
 
-    Private Sub nudTime4A_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub nudTime4A_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudTime4A.ValueChanged
         NumDValueChanged(Me.cboClockType4, nudTime4.Value - nudTime4A.Value, Me.lblWH_Time4A)
     End Sub
 
-    Private Sub nudTime4B_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub nudTime4B_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudTime4B.ValueChanged
         NumDValueChanged(Me.cboClockType4, nudTime4.Value - nudTime4B.Value, Me.lblWH_Time4B)
     End Sub
 
-    Private Sub nudTime5B_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub nudTime5B_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudTime5B.ValueChanged
         NumDValueChanged(Me.cboClockType5, nudTime5.Value - nudTime5B.Value, Me.lblWH_Time5B)
     End Sub
 
-    Private Sub nudTime5A_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub nudTime5A_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudTime5A.ValueChanged
         NumDValueChanged(Me.cboClockType5, nudTime5.Value - nudTime5A.Value, Me.lblWH_Time5A)
     End Sub
 
-    Private Sub nudTime5_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub nudTime5_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudTime5.ValueChanged
         NumDValueChanged(Me.cboClockType5, nudTime5.Value, Me.lblWH_Time5)
     End Sub
 
-    Private Sub nudTime4_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub nudTime4_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudTime4.ValueChanged
         NumDValueChanged(Me.cboClockType4, nudTime4.Value, Me.lblWH_Time4)
     End Sub
 
-    Private Sub nudTime3_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub nudTime3_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudTime3.ValueChanged
         NumDValueChanged(Me.cboClockType3, nudTime3.Value, Me.lblWH_Time3)
     End Sub
 
-    Private Sub nudTime1A_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub nudTime1A_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudTime1A.ValueChanged
         NumDValueChanged(Me.cboClockType1, nudTime1.Value - nudTime1A.Value, Me.lblWH_Time1A)
     End Sub
 
@@ -222,7 +222,7 @@ Partial Public Class FPC615_Frm_Maintenance
     ''' The clock type applies to all three times of a reminder, so all three labels are redrawn
     ''' together.
     ''' </summary>
-    Private Sub cboClockType1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboClockType1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboClockType1.SelectedIndexChanged
         If frmLoad = False Then Exit Sub
 
         NumDValueChanged(Me.cboClockType1, nudTime1.Value - nudTime1A.Value, Me.lblWH_Time1A)
@@ -230,7 +230,7 @@ Partial Public Class FPC615_Frm_Maintenance
         NumDValueChanged(Me.cboClockType1, nudTime1.Value - nudTime1B.Value, Me.lblWH_Time1B)
     End Sub
 
-    Private Sub cboClockType2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboClockType2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboClockType2.SelectedIndexChanged
         If frmLoad = False Then Exit Sub
 
         NumDValueChanged(Me.cboClockType2, nudTime2.Value, Me.lblWH_Time2)
@@ -238,7 +238,7 @@ Partial Public Class FPC615_Frm_Maintenance
         NumDValueChanged(Me.cboClockType2, nudTime2.Value - nudTime2B.Value, Me.lblWH_Time2B)
     End Sub
 
-    Private Sub cboClockType3_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboClockType3_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboClockType3.SelectedIndexChanged
         If frmLoad = False Then Exit Sub
 
         NumDValueChanged(Me.cboClockType3, nudTime3.Value, Me.lblWH_Time3)
@@ -246,7 +246,7 @@ Partial Public Class FPC615_Frm_Maintenance
         NumDValueChanged(Me.cboClockType3, nudTime3.Value - nudTime3B.Value, Me.lblWH_Time3B)
     End Sub
 
-    Private Sub cboClockType4_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboClockType4_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboClockType4.SelectedIndexChanged
         If frmLoad = False Then Exit Sub
 
         NumDValueChanged(Me.cboClockType4, nudTime4.Value, Me.lblWH_Time4)
@@ -254,7 +254,7 @@ Partial Public Class FPC615_Frm_Maintenance
         NumDValueChanged(Me.cboClockType4, nudTime4.Value - nudTime4B.Value, Me.lblWH_Time4B)
     End Sub
 
-    Private Sub cboClockType5_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboClockType5_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboClockType5.SelectedIndexChanged
         If frmLoad = False Then Exit Sub
 
         NumDValueChanged(Me.cboClockType5, nudTime5.Value, Me.lblWH_Time5)
@@ -262,7 +262,17 @@ Partial Public Class FPC615_Frm_Maintenance
         NumDValueChanged(Me.cboClockType5, nudTime5.Value - nudTime5B.Value, Me.lblWH_Time5B)
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FPC615_Frm_Maintenance_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        For Each cc As ComboBox In New ComboBox() {cboClockType1, cboClockType2, cboClockType3, cboClockType4, cboClockType5}
+            cc.Items.AddRange(ParaSet.StrList.ClockType)
+        Next
+        controllerClock = Date.Now
+        GetContrClock()
+        Timer1.Enabled = True
+        frmLoad = True
+    End Sub
+
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' The clock must be refreshed before the labels, or they would be computed from the
         ' previous tick's time.
         GetContrClock()
@@ -288,25 +298,25 @@ Partial Public Class FPC615_Frm_Maintenance
         NumDValueChanged(Me.cboClockType5, nudTime5.Value - nudTime5B.Value, Me.lblWH_Time5B)
     End Sub
 
-    Private Sub chkWH1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkWH1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkWH1.CheckedChanged
         ' Turning a reminder off only disables its controls. WriteValue still writes all of its
         ' values, with enable set to 0.
         Me.Panel4.Enabled = chkWH1.Checked
     End Sub
 
-    Private Sub chkWH2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkWH2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkWH2.CheckedChanged
         Me.Panel5.Enabled = chkWH2.Checked
     End Sub
 
-    Private Sub chkWH3_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkWH3_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkWH3.CheckedChanged
         Me.Panel6.Enabled = chkWH3.Checked
     End Sub
 
-    Private Sub chkWH4_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkWH4_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkWH4.CheckedChanged
         Me.Panel7.Enabled = chkWH4.Checked
     End Sub
 
-    Private Sub chkWH5_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkWH5_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkWH5.CheckedChanged
         Me.Panel8.Enabled = chkWH5.Checked
     End Sub
 

@@ -103,9 +103,9 @@ Partial Public Class FrmMain
     Private Sub FrmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' These values are copied before InitValue, which may change Common.Language to 1.
-        Common.Language = SysSetting.Language
-        Common.ModAddr = SysSetting.ModAddr
-        Common.Fr_M_Tree = TreeView1
+        APC.Common.Language = SysSetting.Language
+        APC.Common.ModAddr = SysSetting.ModAddr
+        APC.Common.Fr_M_Tree = TreeView1
         InitValue()
         APC.PicDefine.warnFrm = New Frm_DownLoadPic
         APC.PicDefine.warnFrm1700 = New Frm_DownLoadPic1700
@@ -133,10 +133,10 @@ Partial Public Class FrmMain
         ToolStripTextBox3.Text = SysSetting.ModAddr
         ComCheck()
         ' The port starts at 9600 baud, which matches index 2 set on ToolStripComboBox1 below.
-        Common.COM.BaudRate = 9600
-        Common.COM.DataBits = 8
+        APC.Common.COM.BaudRate = 9600
+        APC.Common.COM.DataBits = 8
         ' Any saved value other than 2 gives one stop bit.
-        Common.COM.StopBits = IIf(SysSetting.StopBit = 2, 2, 1)
+        APC.Common.COM.StopBits = IIf(SysSetting.StopBit = 2, 2, 1)
         ' Combo index 1 means two stop bits and 0 means one. The index is kept in Tag as well as
         ' applied.
         ToolStripComboBox3.Tag = IIf(SysSetting.StopBit = 2, 1, 0)
@@ -149,7 +149,7 @@ Partial Public Class FrmMain
         Else
             ' Any language code other than 0 or 2 is stored as 1 (English), so later checks see
             ' only 0, 1 or 2.
-            Common.Language = 1
+            APC.Common.Language = 1
             ToolStripComboBox2.Items.AddRange(New Object() {"No check", "Odd check", "Even Check"})
         End If
         ' Index 0 is "no parity" in all three languages.
@@ -157,8 +157,8 @@ Partial Public Class FrmMain
         ToolStripComboBox1.Items.Clear()
         ToolStripComboBox1.Items.AddRange(New Object() {"2400", "4800", "9600", "19200", "38400"})
         ToolStripComboBox1.SelectedIndex = 2
-        Common.ModAddr = SysSetting.ModAddr
-        Common.ComStyle = Define.ComStyle
+        APC.Common.ModAddr = SysSetting.ModAddr
+        APC.Common.ComStyle = Define.ComStyle
     End Sub
 
 End Class

@@ -64,6 +64,8 @@ Partial Public Class FrmMain
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        ' The address comes from the settings, not from the designer.
+        IpAddr1.IpAddress = My.Settings.IP地址
     End Sub
 
     'Form 重写 Dispose，以清理组件列表。

@@ -26,22 +26,22 @@ Public Class Frm_StateDelay
     Private Sub ReadValue()
         Try
             Dim RWC As RWConfig
-            RWC = ContrConfig.RWConfigList(RegisterName.时间定时器)
+            RWC = ContrConfig.RWConfigList(BigConfig.状态延时)
             '开机定时器
-            EditConfig_1.CValue = RWC.ConfigList(RWNameOffset.开机延时).IndataValue
-            EditConfig_2.CValue = RWC.ConfigList(RWNameOffset.预热时间).IndataValue
-            EditConfig_3.CValue = RWC.ConfigList(RWNameOffset.起动时间).IndataValue
-            EditConfig_4.CValue = RWC.ConfigList(RWNameOffset.起动间隔时间).IndataValue
-            EditConfig_5.CValue = RWC.ConfigList(RWNameOffset.安全运行时间).IndataValue
-            EditConfig_6.CValue = RWC.ConfigList(RWNameOffset.开机怠速时间).IndataValue
-            EditConfig_7.CValue = RWC.ConfigList(RWNameOffset.开机暖机升速时间).IndataValue
+            EditConfig_1.CValue = RWC.ConfigList(Config_State.开机延时).IndataValue
+            EditConfig_2.CValue = RWC.ConfigList(Config_State.预热时间).IndataValue
+            EditConfig_3.CValue = RWC.ConfigList(Config_State.起动时间).IndataValue
+            EditConfig_4.CValue = RWC.ConfigList(Config_State.起动间隔时间).IndataValue
+            EditConfig_5.CValue = RWC.ConfigList(Config_State.安全运行时间).IndataValue
+            EditConfig_6.CValue = RWC.ConfigList(Config_State.开机怠速时间).IndataValue
+            EditConfig_7.CValue = RWC.ConfigList(Config_State.高速暖机时间).IndataValue
             '停机定时器
-            EditConfig_8.CValue = RWC.ConfigList(RWNameOffset.停机延时).IndataValue
-            EditConfig_9.CValue = RWC.ConfigList(RWNameOffset.高速散热时间).IndataValue
-            EditConfig_10.CValue = RWC.ConfigList(RWNameOffset.停机怠速时间).IndataValue
-            EditConfig_11.CValue = RWC.ConfigList(RWNameOffset.得电停机时间).IndataValue
-            EditConfig_12.CValue = RWC.ConfigList(RWNameOffset.等待停稳时间).IndataValue
-            EditConfig_13.CValue = RWC.ConfigList(RWNameOffset.停稳后时间).IndataValue
+            EditConfig_8.CValue = RWC.ConfigList(Config_State.停机延时).IndataValue
+            EditConfig_9.CValue = RWC.ConfigList(Config_State.高速散热时间).IndataValue
+            EditConfig_10.CValue = RWC.ConfigList(Config_State.停机怠速时间).IndataValue
+            EditConfig_11.CValue = RWC.ConfigList(Config_State.得电停机时间).IndataValue
+            EditConfig_12.CValue = RWC.ConfigList(Config_State.机组停稳时间).IndataValue
+            EditConfig_13.CValue = RWC.ConfigList(Config_State.机组停稳后时间).IndataValue
 
             RWC = Nothing
         Catch ex As Exception
@@ -55,22 +55,22 @@ Public Class Frm_StateDelay
     ''' </summary>
     Private Sub WriteValue()
         Dim RWC As RWConfig
-        RWC = ContrConfig.RWConfigList(RegisterName.时间定时器)
+        RWC = ContrConfig.RWConfigList(BigConfig.状态延时)
         '开机定时器
-        RWC.ConfigList(RWNameOffset.开机延时).IndataValue = EditConfig_1.CValue
-        RWC.ConfigList(RWNameOffset.预热时间).IndataValue = EditConfig_2.CValue
-        RWC.ConfigList(RWNameOffset.起动时间).IndataValue = EditConfig_3.CValue
-        RWC.ConfigList(RWNameOffset.起动间隔时间).IndataValue = EditConfig_4.CValue
-        RWC.ConfigList(RWNameOffset.安全运行时间).IndataValue = EditConfig_5.CValue
-        RWC.ConfigList(RWNameOffset.开机怠速时间).IndataValue = EditConfig_6.CValue
-        RWC.ConfigList(RWNameOffset.开机暖机升速时间).IndataValue = EditConfig_7.CValue
+        RWC.ConfigList(Config_State.开机延时).IndataValue = EditConfig_1.CValue
+        RWC.ConfigList(Config_State.预热时间).IndataValue = EditConfig_2.CValue
+        RWC.ConfigList(Config_State.起动时间).IndataValue = EditConfig_3.CValue
+        RWC.ConfigList(Config_State.起动间隔时间).IndataValue = EditConfig_4.CValue
+        RWC.ConfigList(Config_State.安全运行时间).IndataValue = EditConfig_5.CValue
+        RWC.ConfigList(Config_State.开机怠速时间).IndataValue = EditConfig_6.CValue
+        RWC.ConfigList(Config_State.高速暖机时间).IndataValue = EditConfig_7.CValue
         '停机定时器
-        RWC.ConfigList(RWNameOffset.停机延时).IndataValue = EditConfig_8.CValue
-        RWC.ConfigList(RWNameOffset.高速散热时间).IndataValue = EditConfig_9.CValue
-        RWC.ConfigList(RWNameOffset.停机怠速时间).IndataValue = EditConfig_10.CValue
-        RWC.ConfigList(RWNameOffset.得电停机时间).IndataValue = EditConfig_11.CValue
-        RWC.ConfigList(RWNameOffset.等待停稳时间).IndataValue = EditConfig_12.CValue
-        RWC.ConfigList(RWNameOffset.停稳后时间).IndataValue = EditConfig_13.CValue
+        RWC.ConfigList(Config_State.停机延时).IndataValue = EditConfig_8.CValue
+        RWC.ConfigList(Config_State.高速散热时间).IndataValue = EditConfig_9.CValue
+        RWC.ConfigList(Config_State.停机怠速时间).IndataValue = EditConfig_10.CValue
+        RWC.ConfigList(Config_State.得电停机时间).IndataValue = EditConfig_11.CValue
+        RWC.ConfigList(Config_State.机组停稳时间).IndataValue = EditConfig_12.CValue
+        RWC.ConfigList(Config_State.机组停稳后时间).IndataValue = EditConfig_13.CValue
 
 
         RWC = Nothing

@@ -15,10 +15,10 @@ Partial Public Class Frm_UpDate
         网络连接超时 = 4
     End Enum
 
-    Dim httpURL_XML As String = "http://www.gen-controls.example/data/download/APC.xml"
-    Dim httpURL_Exe As String = "http://www.gen-controls.example/data/download/APC"
+    Dim httpURL_XML As String = My.Settings.更新文件地址
+    Dim httpURL_Exe As String = My.Settings.下载地址 + "APC"
 
-    Dim httpIP_Ping As String = "203.0.113.10"
+    Dim httpIP_Ping As String = My.Settings.网络检测地址
 
     ''实例化一个xml文档对象
     Dim xmlDoc As New XmlDocument
@@ -108,6 +108,7 @@ Partial Public Class Frm_UpDate
         Else
             SysSetting.StartUpdate = True
         End If
+        My.Settings.启动时检测更新 = SysSetting.StartUpdate
     End Sub
 
     Private Sub CheckForUpdate()
@@ -400,6 +401,6 @@ Partial Public Class Frm_UpDate
 #End Region
 
     Private Sub LinkLabel1_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
-        Process.Start("http://www.gen-controls.example")
+        Process.Start(My.Settings.主页地址)
     End Sub
 End Class

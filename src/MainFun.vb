@@ -53,13 +53,13 @@ Module MainFun
                 MConfig1 = ContrMonitor.ReadName
                 ' Rebuilds the monitor controller only when the device reports a different
                 ' name. A language suffix is added, e.g. "APC615" becomes "APC615_C" for
-                ' simplified Chinese, "_F" for traditional and "_E" otherwise.
+                ' simplified Chinese, "_TW" for traditional and "_E" otherwise.
                 If MConfig1 <> ContrMonitor.Name Then
                     Select Case SysSetting.Language
                         Case LanguageType.简体中文
                             MConfig2 = (MConfig1) & "_C"
                         Case LanguageType.繁体中文
-                            MConfig2 = (MConfig1) & "_F"
+                            MConfig2 = (MConfig1) & "_TW"
                         Case Else
                             MConfig2 = (MConfig1) & "_E"
                     End Select

@@ -232,7 +232,8 @@ Public Class ModbusTCP
 	''' <param name="startAddress">start address</param>
 	''' <param name="length">len</param>
 	''' <param name="FunNum">function code</param>
-	Public Sub WriteAsyncData(ByVal startAddress As UInt16, ByVal length As UInt16, ByVal FunNum As Byte)
+	''' <param name="rtuFrame">the same request as an RTU frame; the TCP header is built from the other arguments</param>
+	Public Sub WriteAsyncData(ByVal startAddress As UInt16, ByVal length As UInt16, ByVal FunNum As Byte, Optional ByVal rtuFrame() As Byte = Nothing)
 		' Cleared first so a poller never treats the previous reply as the answer to this
 		' request.
 		ReadSuccess = False

@@ -61,9 +61,9 @@ Public Class OperateSet
             End If
         End If
 
-        Common.EngineerPw = Define.SysSetting.EngineerPw
-        Common.UserPw = Define.SysSetting.UserPw
-        Common.UserLimit = Define.SysSetting.UserLimit
+        APC.Common.EngineerPw = Define.SysSetting.EngineerPw
+        APC.Common.UserPw = Define.SysSetting.UserPw
+        APC.Common.UserLimit = Define.SysSetting.UserLimit
         Me.Close()
     End Sub
 
@@ -137,7 +137,7 @@ Public Class OperateSet
     End Sub
 
     Private Sub Linguister()
-        If Common.Language = Common._Language.简体中文 Then '简体中文
+        If APC.Common.Language = APC.Common._Language.简体中文 Then '简体中文
             Me.LblHeader.Text = "修改密码"
             Me.GroupBox1.Text = "技术员"
             Me.CheckBox3.Text = "修改密码"
@@ -151,7 +151,7 @@ Public Class OperateSet
             Me.Label6.Text = "再次输入密码"
             Me.OK_Button.Text = "确定"
             Me.Cancel_Button.Text = "取消"
-        ElseIf Common.Language = Common._Language.繁體中文 Then '繁体中文
+        ElseIf APC.Common.Language = APC.Common._Language.繁體中文 Then '繁体中文
             Me.LblHeader.Text = "修改密碼"
             Me.GroupBox1.Text = "技術員"
             Me.CheckBox3.Text = "修改密碼"

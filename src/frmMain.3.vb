@@ -15,17 +15,17 @@ Partial Public Class FrmMain
         ' The suffix selects the configuration for the language: "APC715" with Chinese gives
         ' "APC715_C". Any unrecognised language falls back to the English "_E".
         Select Case Define.SysSetting.Language
-            Case LanguageType.Chinese
+            Case LanguageType.简体中文
                 ConFigName = ConName & "_C"
                 ChineseToolStripMenuItem.Checked = True
                 ChineseTWToolStripMenuItem.Checked = False
                 EnglishToolStripMenuItem.Checked = False
-            Case LanguageType.ChineseTW
+            Case LanguageType.繁体中文
                 ConFigName = ConName & "_TW"
                 ChineseToolStripMenuItem.Checked = False
                 ChineseTWToolStripMenuItem.Checked = True
                 EnglishToolStripMenuItem.Checked = False
-            Case LanguageType.English
+            Case LanguageType.英文
                 ConFigName = ConName & "_E"
                 ChineseToolStripMenuItem.Checked = False
                 ChineseTWToolStripMenuItem.Checked = False
@@ -242,7 +242,12 @@ Partial Public Class FrmMain
         End If
     End Sub
 
-
+    ''' <summary>
+    ''' Menus, tool bar and status captions in the current language, from the XML's Menu node.
+    ''' </summary>
+    Private Sub Linguister()
+        Define.ContrConfig.RXml.InitMenu(MenuStrip, ToolStrip)
+    End Sub
 
 #End Region
 

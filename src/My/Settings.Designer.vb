@@ -151,6 +151,78 @@ Namespace My
                 Me("停止位") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("127.0.0.1")>  _
+        Public Property IP地址() As String
+            Get
+                Return CType(Me("IP地址"),String)
+            End Get
+            Set
+                Me("IP地址") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("5021")>  _
+        Public Property USB端口() As Integer
+            Get
+                Return CType(Me("USB端口"),Integer)
+            End Get
+            Set
+                Me("USB端口") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8080/APC.xml")>  _
+        Public Property 更新文件地址() As String
+            Get
+                Return CType(Me("更新文件地址"),String)
+            End Get
+            Set
+                Me("更新文件地址") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8080/")>  _
+        Public Property 下载地址() As String
+            Get
+                Return CType(Me("下载地址"),String)
+            End Get
+            Set
+                Me("下载地址") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("127.0.0.1")>  _
+        Public Property 网络检测地址() As String
+            Get
+                Return CType(Me("网络检测地址"),String)
+            End Get
+            Set
+                Me("网络检测地址") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8080/")>  _
+        Public Property 主页地址() As String
+            Get
+                Return CType(Me("主页地址"),String)
+            End Get
+            Set
+                Me("主页地址") = value
+            End Set
+        End Property
     End Class
 End Namespace
 
