@@ -329,7 +329,7 @@ Public Class FPC615_Frm_GensState
     ''' Drops the first three characters of the StrList.Input entry and prefixes ID plus two spaces.
     ''' An entry shorter than three characters gives Mid a negative length, and Mid raises on that.
     ''' </summary>
-    Private Function GetInputString(ByVal Index As Config_Input, ByVal MonitorStr As String, ByVal ID As String) As String
+    Friend Shared Function GetInputString(ByVal Index As Config_Input, ByVal MonitorStr As String, ByVal ID As String) As String
         GetInputString = StrList.Input(ContrMonitor.RWConfigList(10).ConfigList(Index).ModValue)
         GetInputString = ID & "  " & Mid(GetInputString, 4, GetInputString.Length - 3)
         ' A user string replaces the list text only when the setting is 0 and the string is not
@@ -341,11 +341,11 @@ Public Class FPC615_Frm_GensState
     ''' <summary>
     ''' Same as GetInputString, but drops four leading characters and takes a numeric ID.
     ''' </summary>
-    Private Function GetOutputString(ByVal Index As Config_Output, ByVal ID As Byte) As String
+    Friend Shared Function GetOutputString(ByVal Index As Config_Output, ByVal ID As Byte) As String
         GetOutputString = StrList.Output(ContrMonitor.RWConfigList(11).ConfigList(Index).ModValue)
         GetOutputString = ID & "  " & Mid(GetOutputString, 5, GetOutputString.Length - 4)
     End Function
-    Private Sub RemoteOutput(ByVal Index As Config_Output, ByVal btn1 As Button, ByVal btn2 As Button)
+    Friend Shared Sub RemoteOutput(ByVal Index As Config_Output, ByVal btn1 As Button, ByVal btn2 As Button)
         ' Both buttons appear only for setting value 26.
         If ContrMonitor.RWConfigList(11).ConfigList(Index).ModValue = 26 Then
             btn1.Visible = True
@@ -360,7 +360,7 @@ Public Class FPC615_Frm_GensState
     ''' Blanked when either the curve setting or the sensor setting is 0. A sensor type outside 1 to
     ''' 3 enables the labels but leaves the old value text.
     ''' </summary>
-    Private Sub ReadConfigSensor(ByVal SensorType As Config_Sensor, ByVal CurveType As Config_Sensor, ByVal SensorValue As JianKong, ByVal LblC As Label, ByVal LblV As Label)
+    Friend Shared Sub ReadConfigSensor(ByVal SensorType As Config_Sensor, ByVal CurveType As Config_Sensor, ByVal SensorValue As JianKong, ByVal LblC As Label, ByVal LblV As Label)
         If ContrMonitor.RWConfigList(9).ConfigList(CurveType).ModValue = 0 Or ContrMonitor.RWConfigList(9).ConfigList(SensorType).ModValue = 0 Then
             LblC.Enabled = False
             LblV.Enabled = False

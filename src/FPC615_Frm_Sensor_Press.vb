@@ -67,8 +67,8 @@ Public Class FPC615_Frm_Sensor_Press
         Curve_Caption = Me.Text
         Curve_Type = 1
         Curve_CommBox = ComboBox1
-        FPC615_Frm_curve.ShowDialog()
-        FPC615_Frm_curve.Close()
+        Frm_curve.ShowDialog()
+        Frm_curve.Close()
     End Sub
 
     Private Sub EditConfig_1_CValueChange(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditConfig_3.CValueChange, EditConfig_4.CValueChange, EditConfig_1.CValueChange

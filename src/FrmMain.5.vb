@@ -8,7 +8,6 @@ Partial Public Class FrmMain
         fr = New APC715N.Frm_WriteLanguage
         If fr Is Nothing Then Exit Sub
         fr.AutoScroll = True
-        fr.AutoSize = True
         fr.AutoSizeMode = Windows.Forms.AutoSizeMode.GrowAndShrink
         ' MdiParent throws unless this form is an MDI container; it is set before Show so the
         ' editor opens inside it.

@@ -267,6 +267,7 @@ Partial Class Frm_Mains_Option
         Me.ComboBox1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBox1.Font = New System.Drawing.Font("宋体", 10.5!)
         Me.ComboBox1.FormattingEnabled = True
+        Me.ComboBox1.Items.AddRange(New Object() {"3P4W", "3P3W", "2P3W", "1P2W"})
         Me.ComboBox1.Location = New System.Drawing.Point(132, 12)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(219, 22)

@@ -284,7 +284,7 @@ Partial Public Class FrmMain
                 Define.fr.WindowState = FormWindowState.Maximized                                       ' 窗口最大化
                 Define.fr.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
                 Define.fr.AutoScroll = True                                                             '使窗体能够自动调整滚动条
-                Define.fr.AutoSize = True                                                               '窗体大小随着控件大小而变化
+                ' No AutoSize: a maximized child that also sizes itself to its controls never settles under Mono.
                 Define.fr.MdiParent = CType(Me, Form)                                                         '设置父窗体
                 Define.fr.ControlBox = False '不显示标题栏 
                 ' Captions are switched to the current language before Show, so the page never

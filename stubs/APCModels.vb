@@ -64,7 +64,6 @@ Namespace Global.APC
                 .WindowState = FormWindowState.Maximized
                 .AutoSizeMode = AutoSizeMode.GrowAndShrink
                 .AutoScroll = True
-                .AutoSize = True
                 .MdiParent = Common.Frm_MDI
                 .ControlBox = False
                 ' The FPC615 pages come from the APC615 version and have no captions in the XML.

@@ -2,11 +2,10 @@
 ' address byte is a sequence number) goes to the controller simulator, stubs/controller_sim.py, on
 ' 127.0.0.1 port My.Settings.USB端口 as one message: a 2-byte big-endian length, then the report.
 ' The controller's reply comes back the same way. The link is opened on the first report.
-Imports System.Net.Sockets
 
 Module USB_HID
 
-    Private Client As TcpClient
+    Private Client As System.Net.Sockets.TcpClient
 
     ''' <summary>
     ''' Sends one report. Returns the number of bytes sent, 0 when the device cannot be reached.
@@ -14,7 +13,7 @@ Module USB_HID
     Public Function WriteReport(ByVal data() As Byte) As Integer
         Try
             If Client Is Nothing OrElse Not Client.Connected Then
-                Client = New TcpClient()
+                Client = New System.Net.Sockets.TcpClient()
                 Client.NoDelay = True
                 Client.ReceiveTimeout = 1000
                 Client.Connect("127.0.0.1", My.Settings.USB端口)
@@ -58,7 +57,7 @@ Module USB_HID
         Dim got As Integer = 0
         Do While got < data.Length
             Dim n As Integer = Client.GetStream.Read(data, got, data.Length - got)
-            If n = 0 Then Throw New SocketException(10054)
+            If n = 0 Then Throw New System.Net.Sockets.SocketException(10054)
             got += n
         Loop
     End Sub

@@ -7,7 +7,7 @@ dotnet build tests/NorleNix.Tests.vbproj -c Release -o tests/bin/out
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 export MONO_IOMAP=all LD_PRELOAD="$PWD/stubs/ptyshim.so"
 set +e
-xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" tests/bin/out/NorleNix.Tests.dll -xml tests/bin/results.xml -noshadow
+xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" tests/bin/out/NorleNix.Tests.dll -xml tests/bin/results.xml -noshadow -appdomains required
 rc=$?
 set -e
 python3 - tests/bin/results.xml <<'PY'
