@@ -132,7 +132,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ToolStripComboBox1_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripComboBox1.SelectedIndexChanged
-        SysSetting.BaudRate = Val(ToolStripComboBox1.Text)
+        SysSetting.BaudRate = Val(ToolStripComboBox1.SelectedItem)
     End Sub
 
     Private Sub ToolStripComboBox2_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripComboBox2.SelectedIndexChanged

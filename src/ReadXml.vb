@@ -91,7 +91,8 @@ Public Class ReadXml
             FrmMain.ToolStripStatusLabel2.Text = MenuDic(FrmMain.ToolStripStatusLabel2.Name)
             FrmMain.Button1.Text = MenuDic(FrmMain.Button1.Name)
             For i As Integer = 0 To MenuS.Items.Count - 1
-                If TypeOf MenuS.Items(i) Is ToolStripMenuItem Then
+                ' Mono merges unnamed window items of the maximized page into the menu bar.
+                If TypeOf MenuS.Items(i) Is ToolStripMenuItem AndAlso MenuS.Items(i).Name <> "" Then
                     TM = CType(MenuS.Items(i), ToolStripMenuItem)
                     TM.Text = MenuDic(TM.Name)
                     For Each TI In TM.DropDownItems
@@ -135,8 +136,9 @@ Public Class ReadXml
     Public Sub InitTreeView(ByVal aTreeView As TreeView)
         Dim TNode As System.Windows.Forms.TreeNode
         Dim XN As XmlNode
-        xmlNode = xmlDoc.SelectSingleNode("//TreeView")
+        ' Cleared first: under Mono clearing selects and opens a page, which reuses xmlNode.
         aTreeView.Nodes.Clear()
+        xmlNode = xmlDoc.SelectSingleNode("//TreeView")
         If xmlNode IsNot Nothing Then
             xmlNodeList = xmlNode.ChildNodes
             For Each XN In xmlNodeList

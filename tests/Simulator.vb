@@ -7,6 +7,7 @@ Public Class Simulator
 
     Private ReadOnly Proc As Process
     Public ReadOnly DumpFile As String = Path.GetTempFileName()
+    Public ReadOnly Log As New Text.StringBuilder
 
     Public Shared ReadOnly Root As String = FindRoot()
 
@@ -32,6 +33,7 @@ Public Class Simulator
         File.WriteAllText(stateFile, state)
         File.Delete(DumpFile)
         Proc = Process.Start(New ProcessStartInfo("python3", String.Format("""{0}"" ""{1}"" --dump ""{2}""", Path.Combine(Root, "stubs", "controller_sim.py"), stateFile, DumpFile)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        AddHandler Proc.OutputDataReceived, Sub(o, e) Log.AppendLine(e.Data)
         Proc.BeginOutputReadLine()
         Dim t As Integer = 0
         While Not File.Exists("/dev/ttyUSB0") And t < 100

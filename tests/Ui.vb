@@ -8,6 +8,10 @@ Public Class Ui
     Private WithEvents Clicker As New Windows.Forms.Timer With {.Interval = 100}
     Public ReadOnly Answer As DialogResult
     Public ReadOnly Texts As New List(Of String)
+    ''' <summary>Message boxes Mono leaves undisposed; disposed with the other forms at the end.</summary>
+    Public Shared ReadOnly Answered As New List(Of Form)
+    ''' <summary>Typed into the login dialog, one each time it asks; Cancel when none is left.</summary>
+    Public ReadOnly Passwords As New Queue(Of String)
 
     Public Sub New(Optional ByVal answer As DialogResult = DialogResult.OK)
         Me.Answer = answer
@@ -17,8 +21,23 @@ Public Class Ui
     Private Sub Clicker_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Clicker.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If f.GetType().Name = "MessageBoxForm" Then
-                Texts.Add(String.Join(" ", f.Controls.Cast(Of Control)().Select(Function(c) c.Text)) & " " & f.Text)
+                Texts.Add(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f) & " " & f.Text)
                 f.DialogResult = Answer
+                Answered.Add(f)
+                Exit Sub
+            End If
+        Next
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If TypeOf f Is InPW AndAlso f.Visible Then
+                ' Clicked after this tick returns, so a message box the click opens is answered too.
+                Dim dlg As InPW = CType(f, InPW)
+                If Passwords.Count = 0 Then
+                    dlg.BeginInvoke(New MethodInvoker(AddressOf dlg.Button2.PerformClick))
+                Else
+                    dlg.TextBox1.Text = Passwords.Dequeue()
+                    dlg.BeginInvoke(New MethodInvoker(AddressOf dlg.Button1.PerformClick))
+                End If
+                Exit Sub
             End If
         Next
     End Sub
@@ -38,6 +57,8 @@ Public Class Ui
         SysSetting.ComName = "USB"
         SysSetting.Language = language
         FirstConnect = True
+        APC.Common.Com_Err = False
+        APC.Common.ComData_Err = False
         Dim f As FrmMain = NorleNix.My.MyProject.Forms.FrmMain
         f.Show()
         Return f
@@ -45,5 +66,24 @@ Public Class Ui
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Clicker.Stop()
+    End Sub
+End Class
+
+''' <summary>
+''' All tests share the program's default forms and the simulator's fixed links, so they run one
+''' after another; the forms are disposed at the end, before the test domain unloads.
+''' </summary>
+<CollectionDefinition("Simulator")>
+Public Class SimulatorCollection
+    Implements ICollectionFixture(Of OpenForms)
+End Class
+
+Public Class OpenForms
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().Concat(Ui.Answered).ToList()
+            f.Dispose()
+        Next
     End Sub
 End Class

@@ -1,0 +1,38 @@
+''' <summary>
+''' Job 2: Help > 检测更新 against the update server stand-in (stubs/update served on loopback).
+''' </summary>
+<Collection("Simulator")>
+Public Class UpdateTests
+
+    Private Shared Function Check(ByVal xmlUrl As String) As Frm_UpDate
+        NorleNix.My.Settings.更新文件地址 = xmlUrl
+        Click_OnLineUpdate = True
+        Dim dlg As New Frm_UpDate
+        dlg.Show()
+        Return dlg
+    End Function
+
+    <Fact>
+    Public Sub ReportsTheNewerVersionAndAMissingFile()
+        Dim server As Process = Process.Start(New ProcessStartInfo("python3", "-m http.server 8080 --bind 127.0.0.1 --directory """ & Path.Combine(Simulator.Root, "stubs", "update") & """") With {.UseShellExecute = False, .RedirectStandardError = True})
+        Try
+            Thread.Sleep(1500)
+            Ui.Main()
+            SysSetting.Language = 0
+            Dim dlg As Frm_UpDate = Check("http://127.0.0.1:8080/APC.xml")
+            Assert.Contains("最新版本:V1.0.1.0", dlg.Label1.Text)
+            Assert.True(dlg.Button1.Enabled)
+            Assert.True(dlg.TreeView1.Nodes.Count > 0)
+            dlg.Close()
+
+            dlg = Check("http://127.0.0.1:8080/missing.xml")
+            Assert.Equal(Common.Info(ParaSet.info_Text.该型号控制器的测试软件尚未上传), dlg.Label1.Text)
+            Assert.False(dlg.Button1.Enabled)
+            dlg.Close()
+        Finally
+            If Not server.HasExited Then server.Kill()
+            NorleNix.My.Settings.更新文件地址 = "http://127.0.0.1:8080/APC.xml"
+            Click_OnLineUpdate = False
+        End Try
+    End Sub
+End Class
