@@ -5,19 +5,26 @@
 <Collection("Simulator")>
 Public Class ConfigTests
 
+    Private ReadOnly sim As Simulator
+
+    Public Sub New(ByVal sim As Simulator)
+        Me.sim = sim
+    End Sub
+
     Private Shared Function Encode(ByVal pw As String) As String
         Return String.Concat(pw.Select(Function(c) Hex(Asc(c) + 6)))
     End Function
 
     Private Shared Function Connected(ByVal main As FrmMain) As FrmMain
-        Ui.Pump(8, Function() main.ToolStripStatusLabel2.Text.EndsWith("APC715"))
+        Ui.Pump(15, Function() main.ToolStripStatusLabel2.Text.EndsWith("APC715"))
         Return main
     End Function
 
     <Fact>
     Public Sub ReadsEditsAndWritesBehindTheLogin()
-        Using sim As New Simulator(350, 7), answers As New Ui()
+        Using answers As New Ui()
             Dim main As FrmMain = Connected(Ui.Main())
+            sim.Write(350, 7)
             main.ReadToolStripButton.PerformClick()
             Ui.Pump(8, Function() Not ComCmd.RConfig)
             Dim delay As Config = ContrConfig.RWConfigList(BigConfig.状态延时).ConfigList(Config_State.开机延时)

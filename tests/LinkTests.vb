@@ -5,6 +5,12 @@
 <Collection("Simulator")>
 Public Class LinkTests
 
+    Private ReadOnly sim As Simulator
+
+    Public Sub New(ByVal sim As Simulator)
+        Me.sim = sim
+    End Sub
+
     Private Shared Function ReadModel(ByVal style As Byte, ByVal name As String) As Boolean
         Define.ComStyle = style
         APC.Common.ComStyle = style
@@ -21,11 +27,9 @@ Public Class LinkTests
 
     <Fact>
     Public Sub ReadsTheModelOverUsbSerialAndTcp()
-        Using New Simulator()
-            Assert.True(ReadModel(0, "USB"), "USB")
-            APC.Common.COM.BaudRate = 9600
-            Assert.True(ReadModel(1, "/dev/ttyUSB0"), "serial")
-            Assert.True(ReadModel(2, "TCP/IP"), "TCP/IP")
-        End Using
+        Assert.True(ReadModel(0, "USB"), "USB")
+        APC.Common.COM.BaudRate = 9600
+        Assert.True(ReadModel(1, "/dev/ttyUSB0"), "serial")
+        Assert.True(ReadModel(2, "TCP/IP"), "TCP/IP")
     End Sub
 End Class

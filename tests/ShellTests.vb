@@ -35,7 +35,6 @@ Public Class ShellTests
         Assert.True(main.APC715ToolStripMenuItem.Checked)
         Using answers As New Ui(DialogResult.OK)
             main.APC716ToolStripMenuItem.PerformClick()
-            Ui.Pump(0.5)
         End Using
         Assert.Equal("APC716", ContrConfig.Name)
         Assert.Equal("APC716", SysSetting.ModName)

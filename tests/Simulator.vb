@@ -1,6 +1,7 @@
 ''' <summary>
-''' Starts stubs/controller_sim.py from a copy of the state file with some registers changed, and
-''' stops it. Dump reads what the simulator wrote back (changed registers and coils).
+''' The controller simulator, stubs/controller_sim.py, started once for all tests from the state
+''' file and stopped at the end with the program's forms. Dump reads what it wrote back (changed
+''' registers and coils); Write sets a register through the program's own link.
 ''' </summary>
 Public Class Simulator
     Implements IDisposable
@@ -19,18 +20,8 @@ Public Class Simulator
         Return d
     End Function
 
-    Public Sub New(ParamArray regs() As Integer)
-        Dim state As String = File.ReadAllText(Path.Combine(Root, "stubs", "controller_state.json"))
-        For k As Integer = 0 To regs.Length - 1 Step 2
-            Dim key As String = """" & regs(k) & """: "
-            If state.Contains(key) Then
-                state = Text.RegularExpressions.Regex.Replace(state, key & "\d+", key & regs(k + 1))
-            Else
-                state = state.Replace("""registers"": {", """registers"": {" & key & regs(k + 1) & ", ")
-            End If
-        Next
-        Dim stateFile As String = Path.GetTempFileName()
-        File.WriteAllText(stateFile, state)
+    Public Sub New()
+        Dim stateFile As String = Path.Combine(Root, "stubs", "controller_state.json")
         File.Delete(DumpFile)
         Proc = Process.Start(New ProcessStartInfo("python3", String.Format("""{0}"" ""{1}"" --dump ""{2}""", Path.Combine(Root, "stubs", "controller_sim.py"), stateFile, DumpFile)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
         AddHandler Proc.OutputDataReceived, Sub(o, e) Log.AppendLine(e.Data)
@@ -43,11 +34,23 @@ Public Class Simulator
         Thread.Sleep(200)
     End Sub
 
+    Public Sub Write(ByVal register As UInt16, ByVal value As UInt16)
+        ' The shell's poll is held meanwhile, as its own timer holds itself while it talks.
+        Dim poll As Windows.Forms.Timer = NorleNix.My.MyProject.Forms.FrmMain.TmrMain
+        poll.Stop()
+        Define.ComStyle = 0
+        Assert.True(Common.ReadWriteData(1, 6, register, value, 0), Log.ToString())
+        poll.Start()
+    End Sub
+
     Public Function Dump() As String
         Return If(File.Exists(DumpFile), File.ReadAllText(DumpFile), "")
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().Concat(Ui.Answered).ToList()
+            f.Dispose()
+        Next
         Process.Start("kill", "-TERM " & Proc.Id).WaitForExit()
         Proc.WaitForExit(5000)
     End Sub

@@ -7,11 +7,11 @@ Public Class StartTests
 
     <Fact>
     Public Sub OpensAndConnectsOverUsb()
-        Using sim As New Simulator(), answers As New Ui()
+        Using answers As New Ui()
             Dim main As FrmMain = Ui.Main()
             Assert.Equal(3, main.TreeView1.Nodes.Count)
             Assert.Equal("文件(&F)", main.FileMenu.Text)
-            Ui.Pump(8, Function() main.ToolStripStatusLabel2.Text.EndsWith("APC715"))
+            Ui.Pump(15, Function() main.ToolStripStatusLabel2.Text.EndsWith("APC715"))
             Assert.Equal(Common.Info(ParaSet.info_Text.已连接) & "-APC715", main.ToolStripStatusLabel2.Text)
         End Using
     End Sub

@@ -55,12 +55,16 @@ Public Class Ui
         Common.ReadConfig()
         SysSetting.ModName = model
         SysSetting.ComName = "USB"
+        Define.ComStyle = 0
+        APC.Common.ComStyle = 0
         SysSetting.Language = language
         FirstConnect = True
         APC.Common.Com_Err = False
         APC.Common.ComData_Err = False
         Dim f As FrmMain = NorleNix.My.MyProject.Forms.FrmMain
         f.Show()
+        ' A test waits for the status bar to show the connection anew.
+        f.ToolStripStatusLabel2.Text = ""
         Return f
     End Function
 
@@ -71,19 +75,9 @@ End Class
 
 ''' <summary>
 ''' All tests share the program's default forms and the simulator's fixed links, so they run one
-''' after another; the forms are disposed at the end, before the test domain unloads.
+''' after another with one simulator.
 ''' </summary>
 <CollectionDefinition("Simulator")>
 Public Class SimulatorCollection
-    Implements ICollectionFixture(Of OpenForms)
-End Class
-
-Public Class OpenForms
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().Concat(Ui.Answered).ToList()
-            f.Dispose()
-        Next
-    End Sub
+    Implements ICollectionFixture(Of Simulator)
 End Class
