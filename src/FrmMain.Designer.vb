@@ -352,14 +352,14 @@ Partial Class FrmMain
         '
         Me.ToolStripSeparator6.Name = "ToolStripSeparator6"
         Me.ToolStripSeparator6.Size = New System.Drawing.Size(148, 6)
-        Me.ToolStripSeparator6.Visible = False
+        Me.ToolStripSeparator6.Visible = True
         '
         'UpdateToolStripMenuItem
         '
         Me.UpdateToolStripMenuItem.Name = "UpdateToolStripMenuItem"
         Me.UpdateToolStripMenuItem.Size = New System.Drawing.Size(151, 22)
         Me.UpdateToolStripMenuItem.Text = "检测更新"
-        Me.UpdateToolStripMenuItem.Visible = False
+        Me.UpdateToolStripMenuItem.Visible = True
         '
         'ToolStripComboBox3
         '
