@@ -166,6 +166,12 @@ Partial Public Class FrmMain
         Panel1.Visible = True
     End Sub
 
+    ' Mono only: ShowDialog (message boxes too) disables and re-enables every open form, which fires the
+    ' open page's EnabledChanged; with ReadWriteFlag still True from a read it reloads the page over the edits.
+    Private Sub FrmMain_EnabledChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.EnabledChanged
+        ReadWriteFlag = False
+    End Sub
+
     Private Sub ToolsMenu_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolsMenu.Click
         APC.Common.ComCmd.ReadPLCDebugData = True
         If APC.Common.TestFrm Is Nothing OrElse APC.Common.TestFrm.IsDisposed Then APC.Common.TestFrm = New Form With {.Text = ToolsMenu.Text}

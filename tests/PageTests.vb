@@ -41,4 +41,56 @@ Public Class PageTests
             main.ChineseToolStripMenuItem.PerformClick()
         End Using
     End Sub
+
+    Private Shared Sub Open(ByVal main As FrmMain, ByVal page As String)
+        main.TreeView1.SelectedNode = AllNodes(main.TreeView1.Nodes).First(Function(n) CType(n.Tag, NodeTagInfo).frmName = page)
+    End Sub
+
+    ''' <summary>As MainWork hands values over: ReadWriteFlag picks the way, then fr.Enabled toggles.</summary>
+    Private Shared Sub Toggle(ByVal read As Boolean)
+        ReadWriteFlag = read
+        fr.Enabled = False
+        fr.Enabled = True
+    End Sub
+
+    <Fact>
+    Public Sub StateDelayPageHandsValuesBothWays()
+        Using answers As New Ui()
+            Dim main As FrmMain = Ui.Main()
+            Open(main, "Frm_StateDelay")
+            Dim delay As Config = ContrConfig.RWConfigList(BigConfig.状态延时).ConfigList(Config_State.预热时间)
+            delay.IndataValue = 25
+            Toggle(True)
+            Dim page As Frm_StateDelay = CType(fr, Frm_StateDelay)
+            Assert.Equal(25D, page.EditConfig_2.NumericUpDown1.Value)
+            page.EditConfig_2.NumericUpDown1.Value = 40
+            Toggle(False)
+            Assert.Equal(40, delay.IndataValue)
+            Assert.Empty(answers.Texts)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CurveDialogStoresAnEditedPointOfAUserCurve()
+        Using answers As New Ui(), driver As New Windows.Forms.Timer With {.Interval = 100}
+            Dim main As FrmMain = Ui.Main()
+            Open(main, "Frm_Sensor_Temp")
+            Toggle(True) ' as a read of the configuration leaves the page
+            Dim page As Frm_Sensor_Temp = CType(fr, Frm_Sensor_Temp)
+            page.ComboBox1.SelectedIndex = 1
+            AddHandler driver.Tick, Sub()
+                                        Dim dlg As Frm_curve = Application.OpenForms.OfType(Of Frm_curve)().FirstOrDefault()
+                                        If dlg Is Nothing OrElse Not dlg.Visible Then Exit Sub
+                                        driver.Stop()
+                                        dlg.DataGridView1.CurrentCell = dlg.DataGridView1.Rows(2).Cells(1)
+                                        If dlg.DataGridView1.BeginEdit(True) Then dlg.DataGridView1.EditingControl.Text = "-20"
+                                        dlg.BeginInvoke(New MethodInvoker(AddressOf dlg.Button1.PerformClick))
+                                    End Sub
+            driver.Start()
+            page.Button1.PerformClick()
+            Dim y As Config = ContrConfig.RWConfigList(BigConfig.传感器设置).ConfigList(Config_Sensor.传感器1第3个点Y值)
+            Assert.Equal(-20, Cint16(y.IndataValue))
+            Assert.Empty(answers.Texts)
+        End Using
+    End Sub
 End Class
