@@ -151,7 +151,8 @@ Partial Public Class FrmMain
 
     Private Sub PrintToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles PrintToolStripMenuItem.Click
         Dim bmp As New Bitmap(fr.Width, fr.Height)
-        fr.DrawToBitmap(bmp, New Rectangle(0, 0, bmp.Width, bmp.Height))
+        ' The page as shown on screen: Mono's DrawToBitmap paints the form without its controls.
+        Graphics.FromImage(bmp).CopyFromScreen(fr.Parent.PointToScreen(fr.Location), Point.Empty, bmp.Size)
         Dim doc As New Printing.PrintDocument
         AddHandler doc.PrintPage, Sub(s As Object, pe As Printing.PrintPageEventArgs) pe.Graphics.DrawImage(bmp, pe.MarginBounds.Location)
         Try

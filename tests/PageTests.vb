@@ -93,4 +93,22 @@ Public Class PageTests
             Assert.Empty(answers.Texts)
         End Using
     End Sub
+
+    ''' <summary>Job 14: File > Print prints the open page; the machine's default printer is CUPS-PDF, writing ~/PDF.</summary>
+    <Fact>
+    Public Sub PrintsTheOpenPage()
+        Dim dir As New DirectoryInfo(Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF"))
+        Dim since As Date = Now
+        Using answers As New Ui()
+            Dim main As FrmMain = Ui.Main()
+            Open(main, "Frm_StateDelay")
+            Ui.Pump(1)
+            main.PrintToolStripMenuItem.PerformClick()
+            Assert.Equal({Common.Info(ParaSet.info_Text.打印完毕) & " " & Common.Info(ParaSet.info_Text.提示)}, answers.Texts)
+        End Using
+        ' A page printed with its controls is some 50 KB; the bare form is 5 KB.
+        Dim printed As Func(Of Boolean) = Function() dir.Exists AndAlso dir.GetFiles("*.pdf").Any(Function(f) f.LastWriteTime >= since AndAlso f.Length > 20000)
+        Ui.Pump(20, printed)
+        Assert.True(printed())
+    End Sub
 End Class
