@@ -151,7 +151,8 @@ Partial Public Class FrmMain
 
     Private Sub PrintToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles PrintToolStripMenuItem.Click
         Dim bmp As New Bitmap(fr.Width, fr.Height)
-        fr.DrawToBitmap(bmp, New Rectangle(0, 0, bmp.Width, bmp.Height))
+        ' The page as shown on screen: Mono's DrawToBitmap paints the form without its controls.
+        Graphics.FromImage(bmp).CopyFromScreen(fr.Parent.PointToScreen(fr.Location), Point.Empty, bmp.Size)
         Dim doc As New Printing.PrintDocument
         AddHandler doc.PrintPage, Sub(s As Object, pe As Printing.PrintPageEventArgs) pe.Graphics.DrawImage(bmp, pe.MarginBounds.Location)
         Try
@@ -164,6 +165,12 @@ Partial Public Class FrmMain
 
     Private Sub Splitter1_MouseEnter(ByVal sender As Object, ByVal e As EventArgs) Handles Splitter1.MouseEnter
         Panel1.Visible = True
+    End Sub
+
+    ' Mono only: ShowDialog (message boxes too) disables and re-enables every open form, which fires the
+    ' open page's EnabledChanged; with ReadWriteFlag still True from a read it reloads the page over the edits.
+    Private Sub FrmMain_EnabledChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.EnabledChanged
+        ReadWriteFlag = False
     End Sub
 
     Private Sub ToolsMenu_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolsMenu.Click
