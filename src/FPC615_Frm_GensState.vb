@@ -325,77 +325,6 @@ Public Class FPC615_Frm_GensState
             Timer1.Enabled = True
         End Try
     End Sub
-    ''' <summary>
-    ''' Drops the first three characters of the StrList.Input entry and prefixes ID plus two spaces.
-    ''' An entry shorter than three characters gives Mid a negative length, and Mid raises on that.
-    ''' </summary>
-    Friend Shared Function GetInputString(ByVal Index As Config_Input, ByVal MonitorStr As String, ByVal ID As String) As String
-        GetInputString = StrList.Input(ContrMonitor.RWConfigList(10).ConfigList(Index).ModValue)
-        GetInputString = ID & "  " & Mid(GetInputString, 4, GetInputString.Length - 3)
-        ' A user string replaces the list text only when the setting is 0 and the string is not
-        ' blank.
-        If ContrMonitor.RWConfigList(10).ConfigList(Index).ModValue = 0 Then
-            GetInputString = IIf(Trim(MonitorStr) = "", GetInputString, ID & "  " & MonitorStr)
-        End If
-    End Function
-    ''' <summary>
-    ''' Same as GetInputString, but drops four leading characters and takes a numeric ID.
-    ''' </summary>
-    Friend Shared Function GetOutputString(ByVal Index As Config_Output, ByVal ID As Byte) As String
-        GetOutputString = StrList.Output(ContrMonitor.RWConfigList(11).ConfigList(Index).ModValue)
-        GetOutputString = ID & "  " & Mid(GetOutputString, 5, GetOutputString.Length - 4)
-    End Function
-    Friend Shared Sub RemoteOutput(ByVal Index As Config_Output, ByVal btn1 As Button, ByVal btn2 As Button)
-        ' Both buttons appear only for setting value 26.
-        If ContrMonitor.RWConfigList(11).ConfigList(Index).ModValue = 26 Then
-            btn1.Visible = True
-            btn2.Visible = True
-        Else
-            btn1.Visible = False
-            btn2.Visible = False
-        End If
-    End Sub
-
-    ''' <summary>
-    ''' Blanked when either the curve setting or the sensor setting is 0. A sensor type outside 1 to
-    ''' 3 enables the labels but leaves the old value text.
-    ''' </summary>
-    Friend Shared Sub ReadConfigSensor(ByVal SensorType As Config_Sensor, ByVal CurveType As Config_Sensor, ByVal SensorValue As JianKong, ByVal LblC As Label, ByVal LblV As Label)
-        If ContrMonitor.RWConfigList(9).ConfigList(CurveType).ModValue = 0 Or ContrMonitor.RWConfigList(9).ConfigList(SensorType).ModValue = 0 Then
-            LblC.Enabled = False
-            LblV.Enabled = False
-            LblV.Text = "- - -"
-        Else
-            LblC.Enabled = True
-            LblV.Enabled = True
-            Select Case ContrMonitor.RWConfigList(9).ConfigList(SensorType).ModValue
-                Case 1
-                    If RealTimeData(SensorValue) = 32767 Then
-                        LblV.Text = "++++°C,++++°F"
-                    ElseIf RealTimeData(SensorValue) = 32766 Then
-                        LblV.Text = "####°C,####°F"
-                    Else
-                        LblV.Text = Cint16(RealTimeData(SensorValue)) & "°C," & Format(32 + Cint16(RealTimeData(SensorValue)) * 1.8, "###") & "°F"
-                    End If
-                Case 2 ' Pressure in kPa/bar/psi
-                    If RealTimeData(SensorValue) = 32767 Then
-                        LblV.Text = "++++kPa,++++bar,++++psi"
-                    ElseIf RealTimeData(SensorValue) = 32766 Then
-                        LblV.Text = "####kPa,####bar,####psi"
-                    Else
-                        LblV.Text = RealTimeData(SensorValue) & "kPa," & Format(RealTimeData(SensorValue) / 100, "0.00") & "bar," & Format(RealTimeData(SensorValue) * 0.145, "0.00") & "psi"
-                    End If
-                Case 3 ' Percent %
-                    If RealTimeData(SensorValue) = 32767 Then
-                        LblV.Text = "++++%"
-                    ElseIf RealTimeData(SensorValue) = 32766 Then
-                        LblV.Text = "####%"
-                    Else
-                        LblV.Text = RealTimeData(SensorValue) & "%"
-                    End If
-            End Select
-        End If
-    End Sub
 
     ''' <summary>
     ''' Only controls whose names start with "LblV" are reset in these groups. Label3, Label4 and
@@ -494,3 +423,81 @@ Public Class FPC615_Frm_GensState
 
     End Sub
 End Class
+
+''' <summary>
+''' Captions and remote output buttons of the genset state pages (Frm_GensState and
+''' FPC615_Frm_GensState); they use only their arguments and the shared state.
+''' </summary>
+Module GensStateView
+    ''' <summary>
+    ''' Drops the first three characters of the StrList.Input entry and prefixes ID plus two spaces.
+    ''' An entry shorter than three characters gives Mid a negative length, and Mid raises on that.
+    ''' </summary>
+    Friend Function GetInputString(ByVal Index As Config_Input, ByVal MonitorStr As String, ByVal ID As String) As String
+        GetInputString = StrList.Input(ContrMonitor.RWConfigList(10).ConfigList(Index).ModValue)
+        GetInputString = ID & "  " & Mid(GetInputString, 4, GetInputString.Length - 3)
+        ' A user string replaces the list text only when the setting is 0 and the string is not
+        ' blank.
+        If ContrMonitor.RWConfigList(10).ConfigList(Index).ModValue = 0 Then
+            GetInputString = IIf(Trim(MonitorStr) = "", GetInputString, ID & "  " & MonitorStr)
+        End If
+    End Function
+    ''' <summary>
+    ''' Same as GetInputString, but drops four leading characters and takes a numeric ID.
+    ''' </summary>
+    Friend Function GetOutputString(ByVal Index As Config_Output, ByVal ID As Byte) As String
+        GetOutputString = StrList.Output(ContrMonitor.RWConfigList(11).ConfigList(Index).ModValue)
+        GetOutputString = ID & "  " & Mid(GetOutputString, 5, GetOutputString.Length - 4)
+    End Function
+    Friend Sub RemoteOutput(ByVal Index As Config_Output, ByVal btn1 As Button, ByVal btn2 As Button)
+        ' Both buttons appear only for setting value 26.
+        If ContrMonitor.RWConfigList(11).ConfigList(Index).ModValue = 26 Then
+            btn1.Visible = True
+            btn2.Visible = True
+        Else
+            btn1.Visible = False
+            btn2.Visible = False
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Blanked when either the curve setting or the sensor setting is 0. A sensor type outside 1 to
+    ''' 3 enables the labels but leaves the old value text.
+    ''' </summary>
+    Friend Sub ReadConfigSensor(ByVal SensorType As Config_Sensor, ByVal CurveType As Config_Sensor, ByVal SensorValue As JianKong, ByVal LblC As Label, ByVal LblV As Label)
+        If ContrMonitor.RWConfigList(9).ConfigList(CurveType).ModValue = 0 Or ContrMonitor.RWConfigList(9).ConfigList(SensorType).ModValue = 0 Then
+            LblC.Enabled = False
+            LblV.Enabled = False
+            LblV.Text = "- - -"
+        Else
+            LblC.Enabled = True
+            LblV.Enabled = True
+            Select Case ContrMonitor.RWConfigList(9).ConfigList(SensorType).ModValue
+                Case 1
+                    If RealTimeData(SensorValue) = 32767 Then
+                        LblV.Text = "++++°C,++++°F"
+                    ElseIf RealTimeData(SensorValue) = 32766 Then
+                        LblV.Text = "####°C,####°F"
+                    Else
+                        LblV.Text = Cint16(RealTimeData(SensorValue)) & "°C," & Format(32 + Cint16(RealTimeData(SensorValue)) * 1.8, "###") & "°F"
+                    End If
+                Case 2 ' Pressure in kPa/bar/psi
+                    If RealTimeData(SensorValue) = 32767 Then
+                        LblV.Text = "++++kPa,++++bar,++++psi"
+                    ElseIf RealTimeData(SensorValue) = 32766 Then
+                        LblV.Text = "####kPa,####bar,####psi"
+                    Else
+                        LblV.Text = RealTimeData(SensorValue) & "kPa," & Format(RealTimeData(SensorValue) / 100, "0.00") & "bar," & Format(RealTimeData(SensorValue) * 0.145, "0.00") & "psi"
+                    End If
+                Case 3 ' Percent %
+                    If RealTimeData(SensorValue) = 32767 Then
+                        LblV.Text = "++++%"
+                    ElseIf RealTimeData(SensorValue) = 32766 Then
+                        LblV.Text = "####%"
+                    Else
+                        LblV.Text = RealTimeData(SensorValue) & "%"
+                    End If
+            End Select
+        End If
+    End Sub
+End Module

@@ -1,7 +1,6 @@
 Imports NorleNix.Define
 Imports NorleNix.Common
 Imports NorleNix.Mod_ComProtocol
-Imports NorleNix.FPC615_Frm_GensState
 Partial Public Class Frm_GensState
     Inherits Form
 
