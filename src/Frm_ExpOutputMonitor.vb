@@ -82,6 +82,7 @@ Public Class Frm_ExpOutputMonitor
             Common.LedDisplayN1(Pic_Output15, BitData(38), 14, True)
             Common.LedDisplayN1(Pic_Output16, BitData(38), 15, True)
         End If
+        Timer1.Enabled = True
 
     End Sub
 
@@ -89,7 +90,7 @@ Public Class Frm_ExpOutputMonitor
         Dim strItem As String
         ' Looks up the option text for this config item: its ModValue indexes the output string
         ' list, so a value outside that list fails here.
-        strItem = ParaSet.StrList.Output(ContrMonitor.RWConfigList(16).ConfigList(Index).ModValue)
+        strItem = ParaSet.StrList.Output(ContrMonitor.RWConfigList(17).ConfigList(Index).ModValue)
         ' Replaces the first four characters with the two-digit ID and two spaces, e.g. ID 3 and
         ' "abcdXYZ" give "03  XYZ".
         strItem = Format(ID, "00") & "  " & Mid(strItem, 5, strItem.Length - 4)

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Jobs 9, 11 and 12 against the controller simulator, from the pages as a user works them: the
-''' genset state page's remote output button, the event log read and clear, the clock calibration
-''' and the language strings written to the controller's flash.
+''' genset state page's remote output button, the expansion output monitor, the event log read and
+''' clear, the clock calibration and the language strings written to the controller's flash.
 ''' </summary>
 <Collection("Simulator")>
 Public Class MonitorTests
@@ -38,6 +38,23 @@ Public Class MonitorTests
             page.Btn_32.PerformClick()
             Ui.Pump(5, Function() sim.Dump().Contains("""22"": 0"))
             Assert.Contains("""22"": 0", sim.Dump())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ExpansionOutputMonitorShowsAndFollowsTheOutputSettings()
+        ' Output 1's setting is register 2303 of the expansion output block at 2300.
+        Using answers As New Ui()
+            Dim main As FrmMain = Connected()
+            Dim shown As Func(Of Integer, String) = Function(n) "01  " & Mid(ParaSet.StrList.Output(n), 5)
+            sim.Write(2303, 2)
+            Dim page As Frm_ExpOutputMonitor = Open(main, main.TreeView1.Nodes(1).Nodes(1))
+            Ui.Pump(8, Function() page.LblC_81.Text = shown(2))
+            Assert.Equal(shown(2), page.LblC_81.Text)
+            sim.Write(2303, 3)
+            Ui.Pump(8, Function() page.LblC_81.Text = shown(3))
+            Assert.Equal(shown(3), page.LblC_81.Text)
+            sim.Write(2303, 0)
         End Using
     End Sub
 
