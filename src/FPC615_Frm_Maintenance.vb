@@ -1,6 +1,99 @@
 Partial Public Class FPC615_Frm_Maintenance
     Inherits System.Windows.Forms.Form
 
+    Private Sub FPC615_Frm_Maintenance_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+        ' ReadWriteFlag chooses between reloading the controls and pushing them into the config.
+        If ReadWriteFlag Then
+            ReadValue()
+        Else
+            WriteValue()
+        End If
+    End Sub
+
+    Private Sub FPC615_Frm_Maintenance_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        WriteValue()
+    End Sub
+
+    ''' <summary>
+    ''' 从配置读取数据到控件
+    ''' </summary>
+    Private Sub ReadValue()
+        ' The same blocks of 20 entries as WriteValue. Each clock type is set before its hours, whose
+        ' ValueChanged handler reads it.
+        Try
+            With ContrConfig.RWConfigList(15)
+                cboClockType1.SelectedIndex = .ConfigList(7).IndataValue
+                chkWH1.Checked = IIf(.ConfigList(0).IndataValue = 1, True, False)
+                nudTime1.Value = .ConfigList(1).IndataValue
+                cboAction1.SelectedIndex = .ConfigList(2).IndataValue
+                nudTime1A.Value = .ConfigList(3).IndataValue
+                cboAction1A.SelectedIndex = .ConfigList(4).IndataValue
+                nudTime1B.Value = .ConfigList(5).IndataValue
+                cboAction1B.SelectedIndex = .ConfigList(6).IndataValue
+                chkReset1.Checked = IIf(.ConfigList(8).IndataValue = 1, True, False)
+
+                cboClockType2.SelectedIndex = .ConfigList(27).IndataValue
+                chkWH2.Checked = IIf(.ConfigList(20).IndataValue = 1, True, False)
+                nudTime2.Value = .ConfigList(21).IndataValue
+                cboAction2.SelectedIndex = .ConfigList(22).IndataValue
+                nudTime2A.Value = .ConfigList(23).IndataValue
+                cboAction2A.SelectedIndex = .ConfigList(24).IndataValue
+                nudTime2B.Value = .ConfigList(25).IndataValue
+                cboAction2B.SelectedIndex = .ConfigList(26).IndataValue
+                chkReset2.Checked = IIf(.ConfigList(28).IndataValue = 1, True, False)
+
+                cboClockType3.SelectedIndex = .ConfigList(47).IndataValue
+                chkWH3.Checked = IIf(.ConfigList(40).IndataValue = 1, True, False)
+                nudTime3.Value = .ConfigList(41).IndataValue
+                cboAction3.SelectedIndex = .ConfigList(42).IndataValue
+                nudTime3A.Value = .ConfigList(43).IndataValue
+                cboAction3A.SelectedIndex = .ConfigList(44).IndataValue
+                nudTime3B.Value = .ConfigList(45).IndataValue
+                cboAction3B.SelectedIndex = .ConfigList(46).IndataValue
+                chkReset3.Checked = IIf(.ConfigList(48).IndataValue = 1, True, False)
+
+                cboClockType4.SelectedIndex = .ConfigList(67).IndataValue
+                chkWH4.Checked = IIf(.ConfigList(60).IndataValue = 1, True, False)
+                nudTime4.Value = .ConfigList(61).IndataValue
+                cboAction4.SelectedIndex = .ConfigList(62).IndataValue
+                nudTime4A.Value = .ConfigList(63).IndataValue
+                cboAction4A.SelectedIndex = .ConfigList(64).IndataValue
+                nudTime4B.Value = .ConfigList(65).IndataValue
+                cboAction4B.SelectedIndex = .ConfigList(66).IndataValue
+                chkReset4.Checked = IIf(.ConfigList(68).IndataValue = 1, True, False)
+
+                cboClockType5.SelectedIndex = .ConfigList(87).IndataValue
+                chkWH5.Checked = IIf(.ConfigList(80).IndataValue = 1, True, False)
+                nudTime5.Value = .ConfigList(81).IndataValue
+                cboAction5.SelectedIndex = .ConfigList(82).IndataValue
+                nudTime5A.Value = .ConfigList(83).IndataValue
+                cboAction5A.SelectedIndex = .ConfigList(84).IndataValue
+                nudTime5B.Value = .ConfigList(85).IndataValue
+                cboAction5B.SelectedIndex = .ConfigList(86).IndataValue
+                chkReset5.Checked = IIf(.ConfigList(88).IndataValue = 1, True, False)
+            End With
+
+            txtBQ1.Text = Config_string.维护1标签
+            txtBQ2.Text = Config_string.维护2标签
+            txtBQ3.Text = Config_string.维护3标签
+            txtBQ4.Text = Config_string.维护4标签
+            txtBQ5.Text = Config_string.维护5标签
+            For Each txt As TextBox In {txtBQ1, txtBQ2, txtBQ3, txtBQ4, txtBQ5}
+                ' An empty label shows the grey hint, which WriteValue turns back into "".
+                If Trim(txt.Text) = "" Then
+                    txt.Text = Info(info_Text.输入维护标签)
+                    txt.ForeColor = Color.FromArgb(124, 124, 124)
+                Else
+                    txt.Text = Trim(txt.Text)
+                    txt.ForeColor = Color.Black
+                End If
+            Next
+
+        Catch ex As Exception
+            MsgBox(ex.Message & vbCr & "Error:" & Name & ".ReadValue", MsgBoxStyle.Critical)
+        End Try
+    End Sub
+
     ''' <summary>
     ''' 向修改寄存器写入数据
     ''' </summary>
@@ -266,9 +359,16 @@ Partial Public Class FPC615_Frm_Maintenance
         For Each cc As ComboBox In New ComboBox() {cboClockType1, cboClockType2, cboClockType3, cboClockType4, cboClockType5}
             cc.Items.AddRange(ParaSet.StrList.ClockType)
         Next
+        ' The action codes are the item indices: the DeadlineAction entries, then ActionType(4).
+        For Each cc As ComboBox In New ComboBox() {cboAction1, cboAction1A, cboAction1B, cboAction2, cboAction2A, cboAction2B, _
+                                               cboAction3, cboAction3A, cboAction3B, cboAction4, cboAction4A, cboAction4B, cboAction5, cboAction5A, cboAction5B}
+            cc.Items.AddRange(ParaSet.StrList.DeadlineAction)
+            cc.Items.Add(ParaSet.StrList.ActionType(4))
+        Next
         controllerClock = Date.Now
         GetContrClock()
         Timer1.Enabled = True
+        ReadValue()
         frmLoad = True
     End Sub
 

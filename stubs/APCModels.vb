@@ -66,8 +66,7 @@ Namespace Global.APC
                 .AutoScroll = True
                 .MdiParent = Common.Frm_MDI
                 .ControlBox = False
-                ' The FPC615 pages come from the APC615 version and have no captions in the XML.
-                If Not FrmName.StartsWith("FPC615_") Then NorleNix.Common.InitControlsName(.Name, Common.fr)
+                NorleNix.Common.InitControlsName(.Name, Common.fr)
                 .Show()
             End With
         End Sub
