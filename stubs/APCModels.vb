@@ -1,8 +1,9 @@
 ' Stand-in for the maker's model libraries APC615, APC715N and APC1700 (namespaces APC615,
 ' APC715N, APC1700), which cannot be had. One implementation, APC.APCModel, serves the three
 ' model classes: it builds the page tree, opens the pages and polls the controller through this
-' program's own Controller (Define.ContrConfig, Define.ContrMonitor), Common.ReadWriteData and
-' pages. Only the members this program calls.
+' program's own Controller (Define.ContrConfig, Define.ContrMonitor), Common.ReadWriteData,
+' MainFun.MainWork's steps and pages (Frm_Translate for the language pack). Only the members this
+' program calls.
 
 Namespace Global.APC
 
@@ -85,6 +86,7 @@ Namespace Global.APC
                 Common.ComCmd.RConfig = False
                 Common.ComCmd.WConfig = False
                 Common.ComCmd.RModeConfig = True
+                Define.ComCmd.ReadUcode = True
                 Linked = True
             End If
 
@@ -99,11 +101,17 @@ Namespace Global.APC
                 If ContrMonitor.AlarmList(i).State Then Common.AlarmType = i : Exit For
             Next
 
-            ' Module values (what the controller holds) for the pages.
-            If Common.ComCmd.RModeConfig Then
-                Common.ComCmd.RModeConfig = False
-                If Not ContrMonitor.ReadModConfigs() Then Linked = False : Exit Sub
-            End If
+            ' What the program and its pages ask through Define.ComCmd is done by MainFun.MainWork's
+            ' steps, one call each: the code table (15), module values (3), remote output (4), a
+            ' configuration write with its login and glyphs (7), flash clear, glyphs and language
+            ' strings (12 to 14). A pending calibration write makes MainWork run its step 11.
+            If Common.ComCmd.RModeConfig Then Common.ComCmd.RModeConfig = False : Define.ComCmd.RModeConfig = True
+            If Common.ComCmd.WConfig Then Common.ComCmd.WConfig = False : Define.ComCmd.WConfig = True
+            For Each n As Byte In {15, 3, 4, 7, 12, 13, 14}
+                WorkNum = n - 1
+                MainFun.MainWork()
+                If WorkNum = 0 Then Linked = False : Exit Sub
+            Next
 
             If Common.ComCmd.RConfig Then
                 Common.ComCmd.RConfig = False
@@ -117,32 +125,6 @@ Namespace Global.APC
                     MsgBox(NorleNix.Common.Info(ParaSet.info_Text.读取数据失败), MsgBoxStyle.Information, NorleNix.Common.Info(ParaSet.info_Text.提示))
                 End If
             End If
-
-            If Common.ComCmd.WConfig Then
-                ' Login and levels as MainFun step 7.
-                If OperatePower = 0 Or OperatePower = 3 Then InPW.ShowDialog()
-                If OperatePower = 1 Or OperatePower = 2 Or OperatePower = 4 Or OperatePower = 5 Then
-                    Common.ReadWriteFlag = False
-                    Common.fr.Enabled = False
-                    Common.fr.Enabled = True
-                    CancelFlag = False
-                    RWWords.Set_Config_string_Position()
-                    FrmMain.Button1.Visible = True
-                    If ContrConfig.WriteConfigs() Then
-                        FrmMain.Button1.Visible = False
-                        MsgBox(NorleNix.Common.Info(ParaSet.info_Text.模块配置写入完成), MsgBoxStyle.Information, NorleNix.Common.Info(ParaSet.info_Text.提示))
-                    Else
-                        FrmMain.Button1.Visible = False
-                        MsgBox(NorleNix.Common.Info(ParaSet.info_Text.写入数据失败), MsgBoxStyle.Information, NorleNix.Common.Info(ParaSet.info_Text.提示))
-                    End If
-                End If
-                Common.ComCmd.WConfig = False
-                Common.ComCmd.RModeConfig = True
-            End If
-
-            ' The calibration page queues its writes in Define.ComCmd.WriteJZData; MainWork runs
-            ' its step 11 for them whenever one is pending.
-            If Define.ComCmd.WriteJZData > 0 Then MainFun.MainWork()
         End Sub
 
     End Class
@@ -191,9 +173,10 @@ Namespace Global.APC715N
         End Sub
     End Module
 
-    ' The language pack editor of the APC715N library (FrmMain's 语言包 menu).
+    ' The language pack editor of the APC715N library (FrmMain's 语言包 menu): this program's own
+    ' language page.
     Public Class Frm_WriteLanguage
-        Inherits Form
+        Inherits NorleNix.Frm_Translate
     End Class
 
 End Namespace
