@@ -102,29 +102,18 @@ Namespace Global.APC
             Next
 
             ' What the program and its pages ask through Define.ComCmd is done by MainFun.MainWork's
-            ' steps, one call each: the code table (15), module values (3), remote output (4), a
-            ' configuration write with its login and glyphs (7), flash clear, glyphs and language
-            ' strings (12 to 14). A pending calibration write makes MainWork run its step 11.
+            ' steps, one call each: the code table (15), module values (3), a configuration read (6),
+            ' remote output (4), a configuration write with its login and glyphs (7), flash clear,
+            ' glyphs and language strings (12 to 14). A pending calibration write makes MainWork run
+            ' its step 11.
             If Common.ComCmd.RModeConfig Then Common.ComCmd.RModeConfig = False : Define.ComCmd.RModeConfig = True
+            If Common.ComCmd.RConfig Then Common.ComCmd.RConfig = False : Define.ComCmd.RConfig = True
             If Common.ComCmd.WConfig Then Common.ComCmd.WConfig = False : Define.ComCmd.WConfig = True
-            For Each n As Byte In {15, 3, 4, 7, 12, 13, 14}
+            For Each n As Byte In {15, 3, 6, 4, 7, 12, 13, 14}
                 WorkNum = n - 1
                 MainFun.MainWork()
                 If WorkNum = 0 Then Linked = False : Exit Sub
             Next
-
-            If Common.ComCmd.RConfig Then
-                Common.ComCmd.RConfig = False
-                If ContrConfig.ReadConfigs() Then
-                    RWWords.Get_Config_string()
-                    Common.ReadWriteFlag = True
-                    Common.fr.Enabled = False
-                    Common.fr.Enabled = True
-                    MsgBox(NorleNix.Common.Info(ParaSet.info_Text.读取配置完成), MsgBoxStyle.Information, NorleNix.Common.Info(ParaSet.info_Text.提示))
-                Else
-                    MsgBox(NorleNix.Common.Info(ParaSet.info_Text.读取数据失败), MsgBoxStyle.Information, NorleNix.Common.Info(ParaSet.info_Text.提示))
-                End If
-            End If
         End Sub
 
     End Class
