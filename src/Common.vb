@@ -193,7 +193,7 @@ Send_Data2:
 
                 DataNum = ByteNum - 6
 
-                ReadRetryNum = 3
+                ReadRetryNum = 4
                 ReDim Define.InData(DataNum - 1)
 
             End If
@@ -377,8 +377,8 @@ Send_Data2:
             If W_Datas(ByteNum - 2) = Define.CRCL And W_Datas(ByteNum - 1) = Define.CRCH Then
 
                 ' ReadRetryNum is also the offset of the payload in the reply: 3 for function 3
-                ' (after address, function and byte count), 4 for function 5. Each register is two
-                ' bytes, high byte first. Chunks land at StartNum + DataIndex \ 2 in InData.
+                ' (after address, function and byte count), 4 for functions 5 and 6. Each register is
+                ' two bytes, high byte first. Chunks land at StartNum + DataIndex \ 2 in InData.
                 For DataIndex = 0 To DataNum - 1 Step 2
                     Define.InData(CurrentPosition + DataIndex \ 2 + StartNum) = W_Datas(DataIndex + ReadRetryNum)
                     Define.InData(CurrentPosition + DataIndex \ 2 + StartNum) = (Define.InData(CurrentPosition + DataIndex \ 2 + StartNum) << 8) + W_Datas(DataIndex + ReadRetryNum + 1)
@@ -411,6 +411,7 @@ LabelRedo:
                 GoTo Send_Data2
 
             End If
+            GoTo Read_Data_End
         End If
 
         ' After a chunk, the rest of the range is requested from StartNum onward. ByteNum is reset
@@ -1034,11 +1035,13 @@ Read_Data_End:
         If exceptionFlag And debugException Then
             Debug.Print(msg)
             Try
-                If FileLen(debugDir) > 512 * 1024 Then
-                    FileCopy(debugDir, debugDir & Format(Now, "yyyyMMddHHmmss").ToString & ".txt")
-                    File.Create(debugDir).Dispose()
+                If debugDir <> "" Then
+                    If FileLen(debugDir) > 512 * 1024 Then
+                        FileCopy(debugDir, debugDir & Format(Now, "yyyyMMddHHmmss").ToString & ".txt")
+                        File.Create(debugDir).Dispose()
+                    End If
+                    File.AppendAllText(debugDir, msg & vbCrLf)
                 End If
-                File.AppendAllText(debugDir, msg & vbCrLf)
 
                 If File.Exists(debugPath) Then
                     If FileLen(debugPath) > 512 * 1024 Then
