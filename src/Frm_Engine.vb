@@ -107,8 +107,8 @@ Public Class Frm_Engine
                 CheckBox2.Checked = True
                 CheckBox3.Checked = False
             Case 1
-                CheckBox2.Checked = False
                 CheckBox3.Checked = True
+                CheckBox2.Checked = False
             Case 2
                 CheckBox2.Checked = True
                 CheckBox3.Checked = True
