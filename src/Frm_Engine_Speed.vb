@@ -7,7 +7,11 @@ Public Class Frm_Engine_Speed
     ''' </summary>
     Private Sub Frm_Engine_Speed_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         If Define.ReadWriteFlag Then
+            RateSpeed = Define.ContrConfig.RWConfigList(2).ConfigList(2).IndataValue
             ReadValue()
+            For Each Ec As EditConfig_ In New EditConfig_() {EditConfig_1, EditConfig_3, EditConfig_5, EditConfig_6, EditConfig_8, EditConfig_9}
+                EditConfig_1_myTrackBar1_ValueChange(Ec, EventArgs.Empty)
+            Next
         Else
             WriteValue()
         End If
