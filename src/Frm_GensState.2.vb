@@ -137,7 +137,7 @@ Partial Public Class Frm_GensState
             If ContrMonitor.RWConfigList(2).ConfigList(0).ModValue = 0 Then
                 GroupBox3.Enabled = False
                 ' The loop variable is typed Label, so every control in GroupBox3 has to be a
-                ' Label. Any other control type throws here, and the empty Catch then ends the
+                ' Label. Any other control type throws here, and the Catch then ends the
                 ' rest of this tick.
                 For Each txt In GroupBox3.Controls
                     If txt.Name.StartsWith("LblV") = True Then
@@ -596,7 +596,7 @@ Partial Public Class Frm_GensState
             End If
 
         Catch ex As Exception
-
+            debugPrint(ex.Message & vbTab & "Error:" & Me.Name, True)
         Finally
             ' This runs on every exit path, so polling resumes even after a communication error or
             ' a failed update.
