@@ -1,6 +1,9 @@
 Partial Public Class Frm_Maintenance
     Inherits System.Windows.Forms.Form
 
+    ' True only after ReadValue has loaded every field; WriteValue saves nothing otherwise.
+    Private readValueOk As Boolean
+
     Private Sub Frm_Maintenance_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         ' Toggling Enabled doubles as a sync signal. ReadWriteFlag chooses between reloading the
         ' controls from the config and pushing the controls into it.
@@ -128,8 +131,10 @@ Partial Public Class Frm_Maintenance
                 End If
             Next
             rwConfig = Nothing
+            readValueOk = True
 
         Catch ex As Exception
+            readValueOk = False
             MsgBox(ex.Message & vbCr & "Error:" & Name & ".ReadValue", MsgBoxStyle.Critical)
 
         End Try
@@ -138,6 +143,7 @@ Partial Public Class Frm_Maintenance
 
     Private Sub WriteValue()
         Dim rwConfig As RWConfig
+        If Not readValueOk Then Return
         Try
 
             rwConfig = ContrConfig.RWConfigList(15)
@@ -231,7 +237,7 @@ Partial Public Class Frm_Maintenance
         str = str & " " & Strings.Right(Format((RealTimeData(181) Mod 24), "00"), 2)
         str = str & ":" & Strings.Right(Format((RealTimeData(182) Mod 60), "00"), 2)
         str = str & ":" & Strings.Right(Format((RealTimeData(183) Mod 60), "00"), 2)
-        controllerClock = Date.Parse(str)
+        If Not Date.TryParse(str, controllerClock) Then controllerClock = Date.Now
     End Sub
 
 #End Region
