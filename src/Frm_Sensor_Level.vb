@@ -1,4 +1,5 @@
 Public Class Frm_Sensor_Level
+    Private ReadFailed As Boolean
     ''' <summary>
     ''' 窗体激活时读取参数，失去焦点时写入参数
     ''' </summary>
@@ -31,10 +32,11 @@ Public Class Frm_Sensor_Level
     ''' 读取参数
     ''' </summary>
     Private Sub ReadValue()
+        ReadFailed = False
         Try
 
             ' One Try covers every field, so the first bad stored value stops loading the rest and
-            ' only shows a message.
+            ' shows a message; saving is then skipped.
             With ContrConfig.RWConfigList(9)
                 ComboBox1.SelectedIndex = .ConfigList(95).IndataValue
                 ComboBox2.SelectedIndex = .ConfigList(96).IndataValue
@@ -53,6 +55,7 @@ Public Class Frm_Sensor_Level
 
             End With
         Catch er As Exception
+            ReadFailed = True
             MsgBox(er.Message & vbCr & "Error:" & Me.Name & ".ReadValue", MsgBoxStyle.Critical)
         End Try
     End Sub
@@ -60,6 +63,7 @@ Public Class Frm_Sensor_Level
     ''' 写入参数
     ''' </summary>
     Private Sub WriteValue()
+        If ReadFailed Then Exit Sub
 
         With ContrConfig.RWConfigList(9)
             ' With nothing selected, SelectedIndex is -1 and that value is stored.
