@@ -44,8 +44,7 @@ Public Class Frm_Sensor_Water
         If ContrConfig.Name = "APC715" Then
             Panel6.Visible = True
             ' The Bar item sits at index 2, matching config value 2. If it is not added and the
-            ' stored unit is 2, setting SelectedIndex in ReadValue throws. The message box then
-            ' shows, and every field after that line keeps its old value.
+            ' stored unit is 2, ReadValue leaves the unit list unselected and reads the rest.
             If APC.Common.ComData_Err Or APC.Common.Com_Err Then
                 ComboBox3.Items.Add("Bar")
             Else
@@ -198,7 +197,9 @@ Public Class Frm_Sensor_Water
             ' Set first. Once the form has loaded, this fires ComboBox3_TextChanged, which
             ' rescales every pressure field before the values below are assigned. That way each
             ' value read lands in the scale of the unit just read.
-            ComboBox3.SelectedIndex = ContrConfig.RWConfigList(14).ConfigList(34).IndataValue
+            If ContrConfig.RWConfigList(14).ConfigList(34).IndataValue < ComboBox3.Items.Count Then
+                ComboBox3.SelectedIndex = ContrConfig.RWConfigList(14).ConfigList(34).IndataValue
+            End If
             With ContrConfig.RWConfigList(9)
                 ComboBox1.SelectedIndex = .ConfigList(400).IndataValue
                 ComboBox2.SelectedIndex = .ConfigList(401).IndataValue
@@ -246,11 +247,14 @@ Public Class Frm_Sensor_Water
         End Try
     End Sub
     ''' <summary>
-    ''' This mirrors ReadValue index by index. A combo box with nothing selected is written as -1.
+    ''' This mirrors ReadValue index by index. ComboBox1 or ComboBox2 with nothing selected is
+    ''' written as -1. With no unit selected, the stored unit is kept.
     ''' </summary>
     Private Sub WriteValue()
         ' The unit index is written as is, so its meaning depends on the ComboBox3 item order.
-        ContrConfig.RWConfigList(14).ConfigList(34).IndataValue = ComboBox3.SelectedIndex
+        If ComboBox3.SelectedIndex >= 0 Then
+            ContrConfig.RWConfigList(14).ConfigList(34).IndataValue = ComboBox3.SelectedIndex
+        End If
         With ContrConfig.RWConfigList(9)
             .ConfigList(400).IndataValue = ComboBox1.SelectedIndex
             .ConfigList(401).IndataValue = ComboBox2.SelectedIndex
@@ -382,17 +386,17 @@ Public Class Frm_Sensor_Water
             EditConfig_9.CView = EditConfig_9.CValue & "%(" & Format$(EditConfig_9.CValue * rateStep / 100, "0") & "kPa," _
                 & Format$(EditConfig_9.CValue * rateStep / 100 * 0.145, "0.00") & "Psi)"
         Else
-            EditConfig_1.CView = EditConfig_1.CValue & "%(" & Format$(EditConfig_1.CValue * rateStep / 100 / 100, "0.00") & "Bar," _
+            EditConfig_1.CView = EditConfig_1.CValue & "%(" & Format$(EditConfig_1.CValue * rateStep / 100, "0") & "Bar," _
                 & Format$(EditConfig_1.CValue * rateStep / 100 * 14.5, "0.00") & "Psi)"
-            EditConfig_3.CView = EditConfig_3.CValue & "%(" & Format$(EditConfig_3.CValue * rateStep / 100 / 100, "0.00") & "Bar," _
+            EditConfig_3.CView = EditConfig_3.CValue & "%(" & Format$(EditConfig_3.CValue * rateStep / 100, "0") & "Bar," _
                 & Format$(EditConfig_3.CValue * rateStep / 100 * 14.5, "0.00") & "Psi)"
-            EditConfig_5.CView = EditConfig_5.CValue & "%(" & Format$(EditConfig_5.CValue * rateStep / 100 / 100, "0.00") & "Bar," _
+            EditConfig_5.CView = EditConfig_5.CValue & "%(" & Format$(EditConfig_5.CValue * rateStep / 100, "0") & "Bar," _
                 & Format$(EditConfig_5.CValue * rateStep / 100 * 14.5, "0.00") & "Psi)"
-            EditConfig_6.CView = EditConfig_6.CValue & "%(" & Format$(EditConfig_6.CValue * rateStep / 100 / 100, "0.00") & "Bar," _
+            EditConfig_6.CView = EditConfig_6.CValue & "%(" & Format$(EditConfig_6.CValue * rateStep / 100, "0") & "Bar," _
                 & Format$(EditConfig_6.CValue * rateStep / 100 * 14.5, "0.00") & "Psi)"
-            EditConfig_8.CView = EditConfig_8.CValue & "%(" & Format$(EditConfig_8.CValue * rateStep / 100 / 100, "0.00") & "Bar," _
+            EditConfig_8.CView = EditConfig_8.CValue & "%(" & Format$(EditConfig_8.CValue * rateStep / 100, "0") & "Bar," _
                 & Format$(EditConfig_8.CValue * rateStep / 100 * 14.5, "0.00") & "Psi)"
-            EditConfig_9.CView = EditConfig_9.CValue & "%(" & Format$(EditConfig_9.CValue * rateStep / 100 / 100, "0.00") & "Bar," _
+            EditConfig_9.CView = EditConfig_9.CValue & "%(" & Format$(EditConfig_9.CValue * rateStep / 100, "0") & "Bar," _
                 & Format$(EditConfig_9.CValue * rateStep / 100 * 14.5, "0.00") & "Psi)"
         End If
     End Sub
