@@ -48,7 +48,7 @@ Public Class Frm_Stop
                     ComboBox3.SelectedIndex = ContrConfig.RWConfigList(8).ConfigList(13).IndataValue - 1
                 Case 1  '按周
                     ComboBox3.SelectedIndex = ContrConfig.RWConfigList(8).ConfigList(14).IndataValue
-                Case 3  '按日期
+                Case 2  '按日期
                     Panel5.Top = ComboBox3.Top - 5
             End Select
             ' The hour and minute lists start at 0, so the index is the value itself; index 7 is 7
