@@ -80,13 +80,12 @@ Public Class Frm_Translate
             MyWriter = My.Computer.FileSystem.OpenTextFileWriter(filename, False, New System.Text.UnicodeEncoding())
             Dim i As Integer
             For i = 0 To Me.DataGridView1.RowCount - 1
-                ' Each column 2 cell must hold a value; Nothing here ends the save through the
-                ' Catch, with only the earlier lines written.
-                Dim Length As Integer = Len(Me.DataGridView1.Item(2, i).Value.ToString())   'add 2013.6.9
+                ' An empty column 2 cell is written as an empty line.
+                Dim Length As Integer = Len(Convert.ToString(Me.DataGridView1.Item(2, i).Value))   'add 2013.6.9
                 Dim CharNumOfCurrLine As Integer = 0
                 Dim j As Integer
                 For j = 0 To Length - 1
-                    c = Me.DataGridView1.Item(2, i).Value.ToString().Substring(j, 1)
+                    c = Convert.ToString(Me.DataGridView1.Item(2, i).Value).Substring(j, 1)
                     ' A character counts 2 units when Asc is negative and its code is above 256,
                     ' else 1, and a line holds at most 22 units. For example, "A" plus ten wide
                     ' characters makes 21 units; an eleventh would make 23, so a space is written
@@ -116,6 +115,7 @@ Public Class Frm_Translate
             If MyWriter IsNot Nothing Then
                 MyWriter.Close()
             End If
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, Common.Info(ParaSet.info_Text.提示))
         End Try
     End Sub
 
@@ -147,7 +147,7 @@ Public Class Frm_Translate
         Define.ZK.OtherStrWordUcode = ""
 
         For i As Integer = 0 To Me.DataGridView1.RowCount - 1
-            RWWords.WriteZiKu(Me.DataGridView1.Item(2, i).Value.ToString(), False)
+            RWWords.WriteZiKu(Convert.ToString(Me.DataGridView1.Item(2, i).Value), False)
         Next
         If Len(Define.ZK.OtherStrWord) = 0 Then
             '添加判断条件，如果没有选择语言种类，
@@ -190,6 +190,7 @@ Public Class Frm_Translate
                 Dim path As String = fileopen.FileName
                 ' Kept so Button2 saves back to this same file.
                 Define.ZK.LanguagePath = path                 '文件路径
+                Me.DataGridView1.Rows.Clear()
                 Select Case Define.SysSetting.Language
                     Case 0                 '中文  0 is chinese,1 is english
                         FillDataGridView(Application.StartupPath + "\Chinese.lang", 1)
