@@ -217,7 +217,7 @@ Partial Public Class Frm_UpDate
         TreeView1.Nodes.Clear()
 
         Dim Browers As HttpWebRequest
-        Dim Response As HttpWebResponse
+        Dim Response As HttpWebResponse = Nothing
         Dim wClient As New WebClient
         Try
             If My.Computer.Network.IsAvailable Then
@@ -278,6 +278,9 @@ Partial Public Class Frm_UpDate
         Catch Err As Exception
             Return ReturnInfo.网络连接失败
         Finally
+            If Response IsNot Nothing Then
+                Response.Close()
+            End If
             wClient.Dispose()
         End Try
     End Function
@@ -330,7 +333,9 @@ Partial Public Class Frm_UpDate
             Next
         End If
 
-        TreeView1.Nodes(0).ExpandAll()
+        If TreeView1.Nodes.Count > 0 Then
+            TreeView1.Nodes(0).ExpandAll()
+        End If
     End Sub
 
     '************************************************************
