@@ -42,7 +42,7 @@ Module MainFun
                 If APC.Common.Com_Err = False Then
                     If Common.OpenCom() = False Then WorkNum = 0 : Exit Sub
                 Else
-                    WorkNum = 0
+                    WorkNum = 0 : Exit Sub
                 End If
 
                 ' Jumps ahead so the next call runs step 15 and loads the code table before
