@@ -75,6 +75,7 @@ Public Class ModbusTCP
 				Return False
 			End If
 
+			If tcpAsyCl IsNot Nothing Then tcpAsyCl.Close()
 			tcpAsyCl = New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
 			' Timeouts are in milliseconds and bound the blocking Send and Receive. _timeout
 			' is Shared, so every instance uses the last value set.
@@ -200,6 +201,10 @@ Public Class ModbusTCP
 				ReadByteLen = &HC
 				StartByte = &HA
 				DataByteLen = 2
+			Case &H1, &H2
+				DataByteLen = CByte((CInt(write_data(10)) * 256 + write_data(11) + 7) \ 8)
+				ReadByteLen = CByte(DataByteLen + 9)
+				StartByte = 9
 			Case Else
 				ReadByteLen = CType(write_data(11) * 2 + 9, Byte)
 				StartByte = 9
@@ -210,7 +215,15 @@ Public Class ModbusTCP
 
 			Try
 				tcpSyncClBuffer = New Byte(ReadByteLen - 1) {}
-				tcpAsyCl.Receive(tcpSyncClBuffer, tcpSyncClBuffer.Length, SocketFlags.None)
+				Dim got As Integer = 0
+				While got < tcpSyncClBuffer.Length
+					Dim n As Integer = tcpAsyCl.Receive(tcpSyncClBuffer, got, tcpSyncClBuffer.Length - got, SocketFlags.None)
+					If n = 0 OrElse (got + n > 7 AndAlso (tcpSyncClBuffer(7) And &H80) <> 0) Then
+						CallReturnInfo(write_data(7), write_data(7), InfoNum.Err_ReadFail)
+						Return False
+					End If
+					got += n
+				End While
 				inData = New Byte(DataByteLen - 1) {}
 				Array.Copy(tcpSyncClBuffer, StartByte, inData, 0, inData.Length)
 				Return True
@@ -240,7 +253,7 @@ Public Class ModbusTCP
 		If tcpAsyCl IsNot Nothing AndAlso tcpAsyCl.Connected = True Then
 			write_data = CreateReadHeader(FunNum, startAddress, length, FunNum)
 			Try
-				tcpAsyCl.BeginSend(write_data, 0, write_data.Length, SocketFlags.None, New AsyncCallback(AddressOf OnSend), Nothing)
+				tcpAsyCl.BeginSend(write_data, 0, write_data.Length, SocketFlags.None, New AsyncCallback(AddressOf OnSend), tcpAsyCl)
 
 				Select Case write_data(7)
 					Case &H3
@@ -255,6 +268,10 @@ Public Class ModbusTCP
 						ReadByteLen = &HC
 						StartByte = &HA
 						DataByteLen = 2
+					Case &H1, &H2
+						DataByteLen = CByte((CInt(write_data(10)) * 256 + write_data(11) + 7) \ 8)
+						ReadByteLen = CByte(DataByteLen + 9)
+						StartByte = 9
 					Case Else
 						ReadByteLen = CType(write_data(11) * 2 + 9, Byte)
 						StartByte = 9
@@ -268,6 +285,7 @@ Public Class ModbusTCP
 
 				tcpAsyCl.BeginReceive(tcpSyncClBuffer, 0, tcpSyncClBuffer.Length, SocketFlags.None, New AsyncCallback(AddressOf OnReceive), tcpAsyCl)
 			Catch ex As Exception
+				CallReturnInfo(FunNum, FunNum, InfoNum.Err_SendFail)
 				If tcpAsyCl.Connected = False Then
 					Connect()
 				End If
@@ -284,6 +302,12 @@ Public Class ModbusTCP
 		If Not result.IsCompleted Then
 			CallReturnInfo(&Hff, &Hff, InfoNum.Err_SendFail)
 		End If
+		Try
+			Dim sock As Socket = CType(result.AsyncState, Socket)
+			sock.EndSend(result)
+		Catch ex As Exception
+			CallReturnInfo(&Hff, &Hff, InfoNum.Err_SendFail)
+		End Try
 	End Sub
 
 	''' <summary>
@@ -291,7 +315,13 @@ Public Class ModbusTCP
 	''' </summary>
 	''' <param name="result"></param>
 	Private Sub OnReceive(ByVal result As IAsyncResult)
-		If Not result.IsCompleted Then
+		Dim n As Integer = 0
+		Try
+			Dim sock As Socket = CType(result.AsyncState, Socket)
+			n = sock.EndReceive(result)
+		Catch ex As Exception
+		End Try
+		If Not result.IsCompleted OrElse n < tcpSyncClBuffer.Length Then
 			ReadSuccess = False
 			CallReturnInfo(&Hff, &Hff, InfoNum.Err_ReadFail)
 		Else
