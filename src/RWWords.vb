@@ -745,13 +745,15 @@ ReWriteLoop:
 
 ComLoop:
         If Tmr_Rxd_Flag Then
-            GoTo DataCorrect
+            Tmr_Rxd.Enabled = False
+            GoTo ErrQuit
         End If
 
         If USB_HID.ReadReport(ReadBuff) Then GoTo DataCorrect
 
         If Tmr_Rxd_Flag Then
-            GoTo DataCorrect
+            Tmr_Rxd.Enabled = False
+            GoTo ErrQuit
         End If
 
         ' DoEvents keeps the form responsive during the busy wait.
@@ -1089,7 +1091,7 @@ ErrQuit:
         'UNICODE的偏移地址=(UNICODE的码-3000H)*72
         Dim fs As System.IO.Stream
         ' Returns 144 hex digits, the 72-byte 24 x 24 bitmap of one character, from an embedded
-        ' table that starts at U+3000. A code past the table's end gives an all-zero bitmap. A
+        ' table that starts at U+3000. A code outside the table gives an all-zero bitmap. A
         ' missing resource gives the same bitmap and shows a message.
         Dim rbuf() As Byte
         Dim ZiKufilename As String
@@ -1098,6 +1100,9 @@ ErrQuit:
         Dim Buff2 As Byte
 
         ' Example: U+4E2D gives (0x4E2D - 0x3000) * 72 = 7725 * 72 = 556200.
+        If StrUcode < &H3000 Then
+            Return New String("0"c, 144)
+        End If
         Offset = (StrUcode - &H3000) * 72
 
         ' The resource name is built from the assembly name, so renaming the assembly changes the
