@@ -263,8 +263,8 @@ Public Class ReadXml
         xmlNode = ParaSet.SelectSingleNode("//" & NodeName)
         If xmlNode IsNot Nothing Then
             xmlNodeList = xmlNode.ChildNodes
-            ' The array is sized by all child nodes, so comment or text children leave trailing
-            ' Nothing entries.
+            ' The array is sized by all child nodes, then trimmed to the element count after the
+            ' loop.
             Dim SArr(xmlNodeList.Count - 1) As String
             Dim i As Integer = 0
             For Each N As XmlNode In xmlNodeList
@@ -273,6 +273,7 @@ Public Class ReadXml
                     i += 1
                 End If
             Next
+            ReDim Preserve SArr(i - 1)
             Return SArr
         Else
             Return Nothing
@@ -403,9 +404,9 @@ Public Class RWConfig
     ''' 群写控制器配置，如果有不符合情况的，只写一个
     ''' </summary>
     Public Function WriteConfig(ByVal BarValue As Byte, ByVal AvgBar As Byte) As Boolean
-        ' Integer division: with AvgBar 100 and 469 entries, percent is 0, so the bar stays at
-        ' BarValue for the whole write. An empty ConfigList throws DivideByZeroException here.
-        Dim percent As Byte = AvgBar \ Me.ConfigList.Count
+        ' percent is the fractional share of AvgBar per entry, so the bar advances even when
+        ' there are more entries than AvgBar.
+        Dim percent As Double = AvgBar / Me.ConfigList.Count
         For i As Int16 = 0 To Me.ConfigList.Count - 1
             '接收比较
             If RealTimeData(170) < 21 Then '船级社未升级程序支持15个
