@@ -98,9 +98,13 @@ Public Class MonitorTests
         Using answers As New Ui()
             Dim main As FrmMain = Connected()
             Dim page As Frm_Translate = Open(main, main.TreeView1.Nodes(2).Nodes(0))
+            ' As a user comes to it after connecting: the code table read at connect is in.
+            Ui.Pump(8, Function() Not ComCmd.ReadUcode)
             Define.ZK.LanguagePath = Path.GetTempFileName()
             page.DataGridView1.Rows.Add(Nothing, "Voltage", "電壓")
             page.DataGridView1.Rows.Add(Nothing, "Speed", "轉速")
+            ' A wide symbol below U+3000 gets a glyph too, a blank one.
+            page.DataGridView1.Rows.Add(Nothing, "Water temperature", "水溫℃")
             page.Button2.Enabled = True
             page.Button2.PerformClick()
             Ui.Pump(15, Function() Not ComCmd.WriteLangString And Not ComCmd.WriteChars)

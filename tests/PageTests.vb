@@ -5,6 +5,12 @@
 <Collection("Simulator")>
 Public Class PageTests
 
+    Private ReadOnly sim As Simulator
+
+    Public Sub New(ByVal sim As Simulator)
+        Me.sim = sim
+    End Sub
+
     Private Shared Function AllNodes(ByVal nodes As TreeNodeCollection) As List(Of TreeNode)
         Dim list As New List(Of TreeNode)
         For Each n As TreeNode In nodes
@@ -66,6 +72,25 @@ Public Class PageTests
             page.EditConfig_2.NumericUpDown1.Value = 40
             Toggle(False)
             Assert.Equal(40, delay.IndataValue)
+            Assert.Empty(answers.Texts)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MaintenancePageOpensWhileTheControllerClockIsUnset()
+        ' A controller clock of 2000-00-00 (month register 226 at 0): the page still reads and
+        ' hands back its values.
+        Using answers As New Ui()
+            Dim main As FrmMain = Ui.Main()
+            Ui.Pump(15, Function() main.ToolStripStatusLabel2.Text.EndsWith("APC715"))
+            sim.Write(226, 0)
+            Ui.Pump(5, Function() RealTimeData(178) = 0)
+            Open(main, "Frm_Maintenance")
+            sim.Write(226, 5)
+            Dim page As Frm_Maintenance = CType(fr, Frm_Maintenance)
+            Dim clockType As Config = ContrConfig.RWConfigList(BigConfig.维护设置).ConfigList(Config_Maintenance.维护1计时方式)
+            Assert.Equal(clockType.IndataValue, page.cboClockType1.SelectedIndex)
+            Toggle(False)
             Assert.Empty(answers.Texts)
         End Using
     End Sub
