@@ -1,6 +1,9 @@
 Partial Public Class FPC615_Frm_Maintenance
     Inherits System.Windows.Forms.Form
 
+    ' True only after ReadValue has loaded every field; WriteValue saves nothing otherwise.
+    Private readValueOk As Boolean
+
     Private Sub FPC615_Frm_Maintenance_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         ' ReadWriteFlag chooses between reloading the controls and pushing them into the config.
         If ReadWriteFlag Then
@@ -88,8 +91,10 @@ Partial Public Class FPC615_Frm_Maintenance
                     txt.ForeColor = Color.Black
                 End If
             Next
+            readValueOk = True
 
         Catch ex As Exception
+            readValueOk = False
             MsgBox(ex.Message & vbCr & "Error:" & Name & ".ReadValue", MsgBoxStyle.Critical)
         End Try
     End Sub
@@ -101,6 +106,7 @@ Partial Public Class FPC615_Frm_Maintenance
         ' Each reminder uses a block of 20 entries starting at 0, 20, 40, 60 and 80, with the same
         ' order inside every block: enable, hours, action, warning A hours, action, warning B
         ' hours, action, clock type, reset. For example, reminder 3 hours go to entry 41.
+        If Not readValueOk Then Return
         Try
             With ContrConfig.RWConfigList(15)
                 .ConfigList(0).IndataValue = CUShort(IIf(chkWH1.Checked, 1, 0))
@@ -188,7 +194,7 @@ Partial Public Class FPC615_Frm_Maintenance
             ' becomes "23". The year is then prefixed with "20". Entry 180 is not used.
             clock = Strings.Right(Format(RealTimeData(177), "00"), 2)
             ' Mod keeps the month at 0 to 12 and the day at 0 to 31. A month or day of 0, or a day
-            ' past the month's end, makes Date.Parse throw, and nothing in this method catches it.
+            ' past the month's end, is no date, and the PC clock is used then too.
             clock = clock & " - " & Strings.Right(Format(RealTimeData(178) Mod 13, "00"), 2)
             clock = clock & " - " & Strings.Right(Format(RealTimeData(179) Mod 32, "00"), 2)
             clock = "20" & clock
@@ -197,7 +203,7 @@ Partial Public Class FPC615_Frm_Maintenance
             clock = clock & ":" & Strings.Right(Format(RealTimeData(182) Mod 60, "00"), 2)
             clock = clock & ":" & Strings.Right(Format(RealTimeData(183) Mod 60, "00"), 2)
 
-            controllerClock = Date.Parse(clock)
+            If Not Date.TryParse(clock, controllerClock) Then controllerClock = Now
         End If
     End Sub
 
