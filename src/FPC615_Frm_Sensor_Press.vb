@@ -1,4 +1,5 @@
 Public Class FPC615_Frm_Sensor_Press
+    Private ReadFailed As Boolean
 
     Private Sub Frm_Sensor_Oil_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         ' Enabling or disabling the form drives the sync: with ReadWriteFlag set it reloads from
@@ -19,6 +20,7 @@ Public Class FPC615_Frm_Sensor_Press
     End Sub
 
     Private Sub ReadValue()
+        ReadFailed = False
         Try
             With ContrConfig.RWConfigList(9)
                 ' An index outside the list throws and ends in the message box below, leaving the
@@ -35,11 +37,13 @@ Public Class FPC615_Frm_Sensor_Press
                 EditConfig_5.CValue = .ConfigList(110).IndataValue
             End With
         Catch ex As Exception
+            ReadFailed = True
             MsgBox(ex.Message + vbCr + "Error:" & Me.Name & ".ReadValue", MsgBoxStyle.Critical)
         End Try
     End Sub
 
     Private Sub WriteValue()
+        If ReadFailed Then Exit Sub
         With ContrConfig.RWConfigList(9)
             ' Each index here must match the one ReadValue uses for the same control.
             .ConfigList(95).IndataValue = ComboBox1.SelectedIndex

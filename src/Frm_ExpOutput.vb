@@ -1,4 +1,5 @@
 Public Class Frm_ExpOutput
+    Private ReadFailed As Boolean
     Dim combsOutput() As ComboBox
     Dim combsAV() As ComboBox
     Dim txtBZ() As TextBox
@@ -36,6 +37,7 @@ Public Class Frm_ExpOutput
 
     End Sub
     Private Sub ReadValue()
+        ReadFailed = False
         Try
             ' Only a stored 1 counts as enabled.
             Me.CheckBox1.Checked = IIf(ContrConfig.RWConfigList(17).ConfigList(0).IndataValue = 1, True, False)
@@ -52,10 +54,12 @@ Public Class Frm_ExpOutput
                 combsAV(i).SelectedIndex = ContrConfig.RWConfigList(17).ConfigList(ItemIndex).IndataValue
             Next
         Catch ex As Exception
+            ReadFailed = True
             MsgBox(ex.Message & vbCr & "Error:" & Me.Name & ".ReadValue", MsgBoxStyle.Critical)
         End Try
     End Sub
     Private Sub WriteValue()
+        If ReadFailed Then Exit Sub
         Dim ItemIndex As UInt16
         Try
             ContrConfig.RWConfigList(17).ConfigList(0).IndataValue = CType(IIf(Me.CheckBox1.Checked, 1, 0), UShort)

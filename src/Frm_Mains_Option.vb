@@ -2,6 +2,7 @@
 ''' Frequency track runs 100-750, i.e. tenths of Hz for 10.0-75.0.
 ''' </summary>
 Public Class Frm_Mains_Option
+    Private ReadFailed As Boolean
 
     Private Sub Frm_Mains_Option_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         ' ReadWriteFlag picks the direction: True reloads the controls, False stores them.
@@ -21,6 +22,7 @@ Public Class Frm_Mains_Option
     End Sub
 
     Private Sub ReadValue()
+        ReadFailed = False
         Try
             Dim RWC As RWConfig
             RWC = ContrConfig.RWConfigList(BigConfig.市电设置)
@@ -36,11 +38,13 @@ Public Class Frm_Mains_Option
             CheckBox3.Checked = RWC.ConfigList(Config_Mains.逆相序监测使能).IndataValue
             RWC = Nothing
         Catch ex As Exception
+            ReadFailed = True
             MsgBox(ex.Message + vbCr + "Error:" + Me.Name + ".ReadValue", MsgBoxStyle.Critical)
         End Try
     End Sub
 
     Private Sub WriteValue()
+        If ReadFailed Then Exit Sub
         Dim RWC As RWConfig
         RWC = ContrConfig.RWConfigList(BigConfig.市电设置)
         RWC.ConfigList(Config_Mains.市电供电系统).IndataValue = ComboBox1.SelectedIndex

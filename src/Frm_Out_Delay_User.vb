@@ -1,4 +1,5 @@
 Public Class Frm_Out_Delay_User
+    Private ReadFailed As Boolean
 
     Dim Index As Byte
     Dim ValidTime_Index As Config_Output
@@ -46,6 +47,7 @@ Public Class Frm_Out_Delay_User
 
     End Sub
     Private Sub ReadValue()
+        ReadFailed = False
         Try
             ' An exception on any field skips the fields after it.
             ComboBox1.SelectedIndex = ContrConfig.RWConfigList(11).ConfigList(OutputContent_index).IndataValue
@@ -59,11 +61,13 @@ Public Class Frm_Out_Delay_User
             Next
 
         Catch ex As Exception
+            ReadFailed = True
             MsgBox(ex.Message & vbCr & "Error:" & Me.Name & ".ReadValue", MsgBoxStyle.Critical)
         End Try
 
     End Sub
     Private Sub WriteValue()
+        If ReadFailed Then Exit Sub
         Try
 
             ContrConfig.RWConfigList(11).ConfigList(OutputContent_index).IndataValue = ComboBox1.SelectedIndex

@@ -1,4 +1,5 @@
 Public Class Frm_Sensor_Oil
+    Private ReadFailed As Boolean
 
     Private Sub Frm_Sensor_Oil_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         ' Enabling or disabling the page either reloads or stores the values, as ReadWriteFlag
@@ -21,6 +22,7 @@ Public Class Frm_Sensor_Oil
         ReadValue()
     End Sub
     Private Sub ReadValue()
+        ReadFailed = False
         Try
             With ContrConfig.RWConfigList(9)
 
@@ -38,10 +40,12 @@ Public Class Frm_Sensor_Oil
 
             End With
         Catch ex As Exception
+            ReadFailed = True
             MsgBox(ex.Message + vbCr + "Error:" + Me.Name + ".ReadValue", MsgBoxStyle.Critical)
         End Try
     End Sub
     Private Sub WriteValue()
+        If ReadFailed Then Exit Sub
         With ContrConfig.RWConfigList(9)
             ' Both combo boxes need a selection before this runs, since a SelectedIndex of -1
             ' cannot convert to UShort and this method has no Try.

@@ -1,4 +1,5 @@
 Public Class Frm_Sensor_Temp
+    Private ReadFailed As Boolean
 
     Private Sub Frm_Sensor_Temp_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         ' Depending on ReadWriteFlag, an enable change either reloads the controls from the
@@ -22,6 +23,7 @@ Public Class Frm_Sensor_Temp
     End Sub
 
     Private Sub ReadValue()
+        ReadFailed = False
         Try
             ' Entry 9 holds the temperature sensor. The ConfigList indices must match WriteValue
             ' one for one; indices 6-8 and 17-42 are left untouched.
@@ -54,11 +56,13 @@ Public Class Frm_Sensor_Temp
                 EditConfig_14.CValue = .ConfigList(50).IndataValue
             End With
         Catch ex As Exception
+            ReadFailed = True
             MsgBox(ex.Message + vbCr + "Error:" + Me.Name + ".ReadValue", MsgBoxStyle.Critical)
         End Try
     End Sub
 
     Private Sub WriteValue()
+        If ReadFailed Then Exit Sub
         Try
             With ContrConfig.RWConfigList(9)
                 ' Stores -1 if nothing is selected.

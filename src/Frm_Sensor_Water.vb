@@ -3,6 +3,7 @@
 ''' ContrConfig.RWConfigList(9), and the pressure unit in RWConfigList(14).ConfigList(34).
 ''' </summary>
 Public Class Frm_Sensor_Water
+    Private ReadFailed As Boolean
     ''' <summary>
     ''' This stays False until Load has finished. ComboBox3_TextChanged checks it.
     ''' </summary>
@@ -193,6 +194,7 @@ Public Class Frm_Sensor_Water
     ''' method.
     ''' </summary>
     Private Sub ReadValue()
+        ReadFailed = False
         Try
             ' Set first. Once the form has loaded, this fires ComboBox3_TextChanged, which
             ' rescales every pressure field before the values below are assigned. That way each
@@ -243,6 +245,7 @@ Public Class Frm_Sensor_Water
                 End If
             End With
         Catch ex As Exception
+            ReadFailed = True
             MsgBox(ex.Message & vbCr & "Error:" & Me.Name & ".ReadValue", MsgBoxStyle.Critical)
         End Try
     End Sub
@@ -251,6 +254,7 @@ Public Class Frm_Sensor_Water
     ''' written as -1. With no unit selected, the stored unit is kept.
     ''' </summary>
     Private Sub WriteValue()
+        If ReadFailed Then Exit Sub
         ' The unit index is written as is, so its meaning depends on the ComboBox3 item order.
         If ComboBox3.SelectedIndex >= 0 Then
             ContrConfig.RWConfigList(14).ConfigList(34).IndataValue = ComboBox3.SelectedIndex

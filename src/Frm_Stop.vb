@@ -1,4 +1,5 @@
 Public Class Frm_Stop
+    Private ReadFailed As Boolean
     Private frmLoad As Boolean    'form load ok flag
 
     '*********************************************
@@ -38,6 +39,7 @@ Public Class Frm_Stop
         frmLoad = True
     End Sub
     Private Sub ReadValue()
+        ReadFailed = False
         Try
             CheckBox1.Checked = ContrConfig.RWConfigList(8).ConfigList(11).IndataValue
             ComboBox2.SelectedIndex = ContrConfig.RWConfigList(8).ConfigList(12).IndataValue
@@ -57,10 +59,12 @@ Public Class Frm_Stop
             ComboBox5.SelectedIndex = ContrConfig.RWConfigList(8).ConfigList(16).IndataValue
             EditConfig_1.CValue = ContrConfig.RWConfigList(8).ConfigList(17).IndataValue
         Catch ex As Exception
+            ReadFailed = True
             MsgBox(ex.Message + vbCr + "Error:" + Me.Name + ".ReadValue", MsgBoxStyle.Critical)
         End Try
     End Sub
     Private Sub WriteValue()
+        If ReadFailed Then Exit Sub
         Try
             ContrConfig.RWConfigList(8).ConfigList(11).IndataValue = IIf(CheckBox1.Checked, 1, 0)
             ContrConfig.RWConfigList(8).ConfigList(12).IndataValue = ComboBox2.SelectedIndex
