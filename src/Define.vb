@@ -271,7 +271,7 @@ Friend Module Define
     ''' One-shot flag. When it is 0, the next remote command sends 0 instead of &amp;HFF00, and
     ''' step 4 then sets it back to 1.
     ''' </summary>
-    Public RemoteContorlFlag As Byte = 1
+    Public RemoteControlFlag As Byte = 1
 
     ''' <summary>
     ''' When True, every monitoring poll in step 2 also reads RWConfigList(13), and a failed

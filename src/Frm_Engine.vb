@@ -7,7 +7,7 @@ Public Class Frm_Engine
     ''' Crank success mode kept in ConfigList(34): 0 is speed only, 1 is oil pressure only, 2 is
     ''' both. It is set only by the checkbox handler.
     ''' </summary>
-    Private sucessIndex As Byte
+    Private successIndex As Byte
     ''' <summary>
     ''' Define.ReadWriteFlag picks the direction: True loads the table into the controls, False
     ''' saves the controls back into the table.
@@ -95,7 +95,7 @@ Public Class Frm_Engine
         item.ConfigList(33).IndataValue = NumericUpDown2.Value
         item.ConfigList(36).IndataValue = EditConfig_4.CValue
         item.ConfigList(37).IndataValue = EditConfig_5.CValue
-        item.ConfigList(34).IndataValue = If(sucessIndex >= 0 AndAlso sucessIndex <= &HFF, sucessIndex, 0)
+        item.ConfigList(34).IndataValue = If(successIndex >= 0 AndAlso successIndex <= &HFF, successIndex, 0)
 
         item = Nothing
     End Sub
@@ -121,7 +121,7 @@ Public Class Frm_Engine
     ''' Handles the two success-condition checkboxes. Clearing the last checked box checks it again,
     ''' so at least one condition is always active.
     ''' </summary>
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CheckBox2.CheckedChanged, CheckBox3.CheckedChanged
+    Private Sub SuccessCondition_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CheckBox2.CheckedChanged, CheckBox3.CheckedChanged
 
         If CheckBox2.Checked = False And CheckBox3.Checked = False Then
 
@@ -129,13 +129,13 @@ Public Class Frm_Engine
 
         End If
         If CheckBox2.Checked = True And CheckBox3.Checked = False Then
-            sucessIndex = 0
+            successIndex = 0
         End If
         If CheckBox2.Checked = False And CheckBox3.Checked = True Then
-            sucessIndex = 1
+            successIndex = 1
         End If
         If CheckBox2.Checked = True And CheckBox3.Checked = True Then
-            sucessIndex = 2
+            successIndex = 2
         End If
         EditConfig_4.Enabled = CheckBox2.Checked
         EditConfig_5.Enabled = CheckBox3.Checked

@@ -124,12 +124,12 @@ Partial Public Class Frm_GensState
     ''' <summary>
     ''' Btn_n1 switches remote output n on and Btn_n2 off (n is 1 to 10). Remote output n is coil
     ''' Fun05.遥控输出口n输出 (19 + n). MainWork step 4 sends the coil RemoteControl - 1, with 0
-    ''' instead of &amp;HFF00 when RemoteContorlFlag is 0.
+    ''' instead of &amp;HFF00 when RemoteControlFlag is 0.
     ''' </summary>
     Private Sub Btn_Remote_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Btn_11.Click, Btn_12.Click, Btn_21.Click, Btn_22.Click, Btn_31.Click, Btn_32.Click, Btn_41.Click, Btn_42.Click, Btn_51.Click, Btn_52.Click, Btn_61.Click, Btn_62.Click, Btn_71.Click, Btn_72.Click, Btn_81.Click, Btn_82.Click, Btn_91.Click, Btn_92.Click, Btn_101.Click, Btn_102.Click
         Dim BtnName As String = CType(sender, Button).Name
         Dim n As Integer = Val(Mid(BtnName, 5, Len(BtnName) - 5))
-        RemoteContorlFlag = IIf(BtnName.EndsWith("2"), 0, 1)
+        RemoteControlFlag = IIf(BtnName.EndsWith("2"), 0, 1)
         ComCmd.RemoteControl = (Fun05.遥控输出口1输出 + n - 1) + 1
     End Sub
 

@@ -216,7 +216,7 @@ Partial Public Class Frm_UpDate
     Public Function ReadInformation() As ReturnInfo
         TreeView1.Nodes.Clear()
 
-        Dim Browers As HttpWebRequest
+        Dim Browser As HttpWebRequest
         Dim Response As HttpWebResponse = Nothing
         Dim wClient As New WebClient
         Try
@@ -226,18 +226,18 @@ Partial Public Class Frm_UpDate
                 End If
 
                 '创建请求
-                Browers = CType(WebRequest.Create(httpURL_XML), HttpWebRequest)
-                Browers.Method = "GET"
+                Browser = CType(WebRequest.Create(httpURL_XML), HttpWebRequest)
+                Browser.Method = "GET"
 
                 If Click_OnLineUpdate = False Then
-                    Browers.Timeout = 3000
+                    Browser.Timeout = 3000
                 Else
-                    Browers.Timeout = 5000
+                    Browser.Timeout = 5000
                 End If
-                Browers.KeepAlive = False
+                Browser.KeepAlive = False
 
                 '获得响应流
-                Response = CType(Browers.GetResponse(), HttpWebResponse)
+                Response = CType(Browser.GetResponse(), HttpWebResponse)
                 xmlDoc.XmlResolver = Nothing
                 Try
                     xmlDoc.Load(Response.GetResponseStream)

@@ -92,7 +92,7 @@ Module MainFun
 
 
                 ''端口灰色时,仍可发送按键查看故障指令
-                If RemoteContorlFlag = 0 Then
+                If RemoteControlFlag = 0 Then
                     ' Function 5 with value 0 or &HFF00, which are the Modbus off and on
                     ' values for a single coil.
                     If Common.ReadWriteData(SysSetting.ModAddr, 5, ComCmd.RemoteControl - 1, 0, 0) = False Then WorkNum = 0 : Exit Sub
@@ -100,7 +100,7 @@ Module MainFun
                     If Common.ReadWriteData(SysSetting.ModAddr, 5, ComCmd.RemoteControl - 1, &HFF00, 0) = False Then WorkNum = 0 : Exit Sub
                 End If
 
-                RemoteContorlFlag = 1
+                RemoteControlFlag = 1
 
                 ComCmd.RemoteControl = 0
             Case 5

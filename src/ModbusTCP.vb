@@ -14,11 +14,11 @@ Public Class ModbusTCP
 		Err_SendFail = 4
 		Err_ReadFail = 5
 	End Enum
-	Public Delegate Sub RetrunInfo(ByVal id As UShort, ByVal funNum As Byte, ByVal ErrorNum As Byte)
-	Public Event OnRetrunInfo As RetrunInfo
+	Public Delegate Sub ReturnInfo(ByVal id As UShort, ByVal funNum As Byte, ByVal ErrorNum As Byte)
+	Public Event OnReturnInfo As ReturnInfo
 #End Region
 
-#Region "Filed Define"
+#Region "Field Define"
 	Private Shared _timeout As UInt16 = 1000
 	Private tcpAsyCl As Socket
 	Private Shared connectDone As New ManualResetEvent(False)
@@ -84,7 +84,7 @@ Public Class ModbusTCP
 			Dim endPoint As New IPEndPoint(ip_tmp, _port)
 			AsynConnecting = True
 			' Connect does not report success in its return value; the outcome arrives through
-			' OnRetrunInfo from ConnectCallback.
+			' OnReturnInfo from ConnectCallback.
 			tcpAsyCl.BeginConnect(endPoint, _
 			New AsyncCallback(AddressOf ConnectCallback), tcpAsyCl)
 		Catch ex As Exception
@@ -94,7 +94,7 @@ Public Class ModbusTCP
 	End Function
 
 	''' <summary>
-	''' Runs on a thread-pool thread, so OnRetrunInfo handlers that touch forms must marshal to
+	''' Runs on a thread-pool thread, so OnReturnInfo handlers that touch forms must marshal to
 	''' the UI thread.
 	''' </summary>
 	Private Sub ConnectCallback(ByVal ar As IAsyncResult)
@@ -121,7 +121,7 @@ Public Class ModbusTCP
 	''' Send the return info
 	''' </summary>
 	Protected Overridable Sub CallReturnInfo(ByVal id As UShort, ByVal funNum As Byte, ByVal InfoNum As Byte)
-		RaiseEvent OnRetrunInfo(id, funNum, InfoNum)
+		RaiseEvent OnReturnInfo(id, funNum, InfoNum)
 	End Sub
 
 	''' <summary>
