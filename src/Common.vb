@@ -95,7 +95,7 @@ Module Common
 
             debugPrint("#############880 波特率" & APC.Common.COM.BaudRate)
 
-            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteData停止位" & APC.Common.COM.StopBits & " 功能码" & FunNum & "起始地址" & vbTab & StartAddr & "长度" & DataLeng)
+            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "ReadWriteData停止位" & APC.Common.COM.StopBits & " 功能码" & FunNum & "起始地址" & vbTab & StartAddr & "长度" & DataLeng)
 
         End If
 
@@ -249,7 +249,7 @@ Send_Data2:
         W_Datas(7) = Define.CRCH
 
         Dim fl_CurrentLeng As UInt16 = CurrentLeng
-        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "MAIN发送数据" & vbTab & ByteArray2HexString(W_Datas))
+        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "MAIN发送数据" & vbTab & ByteArray2HexString(W_Datas))
 
         '无错误情况下才发送数据
         If Define.ComStyle = 0 Then
@@ -351,7 +351,7 @@ Send_Data2:
 
         End If
 
-        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "MAIN收到数据" & vbTab & ByteArray2HexString(W_Datas))
+        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "MAIN收到数据" & vbTab & ByteArray2HexString(W_Datas))
 
         If Define.ComStyle <> 2 Then
 
@@ -1037,7 +1037,7 @@ Read_Data_End:
             Try
                 If debugDir <> "" Then
                     If FileLen(debugDir) > 512 * 1024 Then
-                        FileCopy(debugDir, debugDir & Format(Now, "yyyyMMddHHmmss").ToString & ".txt")
+                        FileCopy(debugDir, debugDir & Format(Now, "yyyyMMddHHmmss") & ".txt")
                         File.Create(debugDir).Dispose()
                     End If
                     File.AppendAllText(debugDir, msg & vbCrLf)
@@ -1046,7 +1046,7 @@ Read_Data_End:
                 If File.Exists(debugPath) Then
                     If FileLen(debugPath) > 512 * 1024 Then
 
-                        FileCopy(debugPath, debugPath & Format(Now, "yyyyMMddHHmmss").ToString & ".txt")
+                        FileCopy(debugPath, debugPath & Format(Now, "yyyyMMddHHmmss") & ".txt")
                         File.Create(debugPath).Dispose()
                     End If
                     File.AppendAllText(debugPath, msg & vbCrLf)
@@ -1067,7 +1067,7 @@ Read_Data_End:
                     ' Past 512 KiB (524288 bytes), the log is copied to a timestamped name and
                     ' emptied before appending.
                     If FileLen(debugPath) > 512 * 1024 Then
-                        FileCopy(debugPath, debugPath & Format(Now, "yyyyMMddHHmmss").ToString & ".txt")
+                        FileCopy(debugPath, debugPath & Format(Now, "yyyyMMddHHmmss") & ".txt")
                         File.Create(debugPath).Dispose()
                     End If
                     File.AppendAllText(debugPath, msg & vbCrLf)

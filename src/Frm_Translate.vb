@@ -57,7 +57,7 @@ Public Class Frm_Translate
                 If Me.DataGridView1.RowCount <= index Then
                     Me.DataGridView1.RowCount = index + 1
                 End If
-                Me.DataGridView1.Item(ColumnIndex, index).Value = strbuf.ToString
+                Me.DataGridView1.Item(ColumnIndex, index).Value = strbuf
                 index += 1
             End While
         Catch ex As Exception
@@ -201,7 +201,7 @@ Public Class Frm_Translate
                 End Select
                 FillDataGridView(path, 2)
                 ' The name is the file name with ".lang" removed, so "French.lang" gives "French".
-                Define.ZK.LanguageNameStr = fileopen.FileName.Substring(fileopen.FileName.LastIndexOf("\") + 1).Replace(".lang", "").ToString()
+                Define.ZK.LanguageNameStr = fileopen.FileName.Substring(fileopen.FileName.LastIndexOf("\") + 1).Replace(".lang", "")
                 Me.Column2.HeaderText = Define.ZK.LanguageNameStr
                 FileClose(LangNum)
                 Me.Button2.Enabled = True
