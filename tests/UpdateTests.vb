@@ -1,5 +1,5 @@
 ''' <summary>
-''' Job 2: Help > 检测更新 against the update server stand-in (stubs/update served on loopback).
+''' Job 2: Help > 检测更新 against the update server stand-in (stubs/update served over HTTPS on localhost).
 ''' </summary>
 <Collection("Simulator")>
 Public Class UpdateTests
@@ -14,24 +14,25 @@ Public Class UpdateTests
 
     <Fact>
     Public Sub ReportsTheNewerVersionAndAMissingFile()
-        Dim server As Process = Process.Start(New ProcessStartInfo("python3", "-m http.server 8080 --bind 127.0.0.1 --directory """ & Path.Combine(Simulator.Root, "stubs", "update") & """") With {.UseShellExecute = False, .RedirectStandardError = True})
+        Dim server As Process = Process.Start(New ProcessStartInfo("python3", """" & Path.Combine(Simulator.Root, "stubs", "update_server.py") & """") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+        Dim address As String = NorleNix.My.Settings.更新文件地址
         Try
-            Thread.Sleep(1500)
+            server.StandardOutput.ReadLine()
             Ui.Main()
             SysSetting.Language = 0
-            Dim dlg As Frm_UpDate = Check("http://127.0.0.1:8080/APC.xml")
+            Dim dlg As Frm_UpDate = Check(address)
             Assert.Contains("最新版本:V1.0.1.0", dlg.Label1.Text)
             Assert.True(dlg.Button1.Enabled)
             Assert.True(dlg.TreeView1.Nodes.Count > 0)
             dlg.Close()
 
-            dlg = Check("http://127.0.0.1:8080/missing.xml")
+            dlg = Check(address.Replace("APC.xml", "missing.xml"))
             Assert.Equal(Common.Info(ParaSet.info_Text.该型号控制器的测试软件尚未上传), dlg.Label1.Text)
             Assert.False(dlg.Button1.Enabled)
             dlg.Close()
         Finally
             If Not server.HasExited Then server.Kill()
-            NorleNix.My.Settings.更新文件地址 = "http://127.0.0.1:8080/APC.xml"
+            NorleNix.My.Settings.更新文件地址 = address
             Click_OnLineUpdate = False
         End Try
     End Sub

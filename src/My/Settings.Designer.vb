@@ -178,7 +178,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8080/APC.xml")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://localhost:8443/APC.xml")>  _
         Public Property 更新文件地址() As String
             Get
                 Return CType(Me("更新文件地址"),String)
@@ -190,7 +190,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8080/")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://localhost:8443/")>  _
         Public Property 下载地址() As String
             Get
                 Return CType(Me("下载地址"),String)
@@ -214,7 +214,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8080/")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://localhost:8443/")>  _
         Public Property 主页地址() As String
             Get
                 Return CType(Me("主页地址"),String)
