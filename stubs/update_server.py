@@ -10,7 +10,10 @@ if not os.path.exists(pem):
     subprocess.run(['openssl', 'req', '-x509', '-newkey', 'rsa:2048', '-nodes', '-days', '365',
                     '-subj', '/CN=localhost', '-addext', 'subjectAltName=DNS:localhost',
                     '-keyout', pem, '-out', pem], check=True, capture_output=True)
-subprocess.run(['cert-sync', '--user', pem], check=True, capture_output=True)
+# cert-sync writes a new certificate under the same file name as an older one for localhost and then
+# removes the older one, file and all, so a second pass is needed to add it back.
+for k in range(2):
+    subprocess.run(['cert-sync', '--user', pem], check=True, capture_output=True)
 handler = functools.partial(http.server.SimpleHTTPRequestHandler, directory=os.path.join(here, 'update'))
 server = http.server.ThreadingHTTPServer(('127.0.0.1', 8443), handler)
 context = ssl.SSLContext(ssl.PROTOCOL_TLS_SERVER)
