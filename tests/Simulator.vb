@@ -53,5 +53,10 @@ Public Class Simulator
         Next
         Process.Start("kill", "-TERM " & Proc.Id).WaitForExit()
         Proc.WaitForExit(5000)
+        ' Mono's timer thread wakes to clear the timers that the last reads and the update check
+        ' dropped when the next of them falls due, within 5 s (the longest timeout the program sets).
+        ' The runner's domain unload aborts that thread, and an abort while it sorts its list ends
+        ' the runner without results (CI once hung there), so the end waits past them.
+        Thread.Sleep(6000)
     End Sub
 End Class
